@@ -34,6 +34,8 @@ Class NoTabTextBox
 End Class
 Class TextBoxGotFocusLostFocus
     Inherits TextBox
+    Public NewFocus As Boolean
+    Public Shadows LostFocus As Boolean
     <System.Security.Permissions.UIPermission(System.Security.Permissions.SecurityAction.Demand, Window:=System.Security.Permissions.UIPermissionWindow.AllWindows)> _
     Protected Overrides Sub WndProc(ByRef m As Message)
         Const WM_SETFOCUS As Integer = &H7
@@ -85,4 +87,16 @@ Class DratefenTabPage
     End Sub
     Overloads Sub LostFocus()
     End Sub
+End Class
+
+Class DratefenGroupBox
+    Inherits GroupBox
+End Class
+
+Class DratefenTrackBar
+    Inherits TrackBar
+End Class
+
+Class DratefenTabControl
+    Inherits TabControl
 End Class
