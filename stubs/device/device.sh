@@ -1,36 +1,38 @@
 #!/usr/bin/env bash
 # Stand-in for the field module: starts or stops the simulated device.
-#   device.sh start REGFILE [ADDRESS]  pty pair /dev/ttyUSB0 <-> /tmp/zdev0, the Modbus slave on
-#                                      /tmp/zdev0 (its table dumped to /tmp/zdev0.regs on writes),
+#   device.sh start REGFILE [ADDRESS]  the pty pair $DEVICE_PORT (default /dev/ttyUSB0, the program's
+#                                      end) <-> /tmp/zdev.NAME, the Modbus slave on the second end
+#                                      (its table dumped to /tmp/zdev.NAME.regs after each write),
 #                                      and the pty shim built to /tmp/ptyshim.so
 #   device.sh stop
-#   device.sh shim                     only build the pty shim /tmp/ptyshim.so
+#   device.sh shim                     only build the pty shim
 #   device.sh run REGFILE COMMAND...   start, run COMMAND with the shim preloaded, stop
 set -e
 here=$(cd "$(dirname "$0")" && pwd)
+port=${DEVICE_PORT:-/dev/ttyUSB0}
+dev=/tmp/zdev.$(basename "$port")
+shim() {
+    [ /tmp/ptyshim.so -nt "$here/ptyshim.c" ] || gcc -shared -fPIC -o /tmp/ptyshim.so "$here/ptyshim.c" -ldl
+}
 stop() {
-    for f in /tmp/zdev0.slave.pid /tmp/zdev0.socat.pid; do
+    for f in $dev.slave.pid $dev.socat.pid; do
         [ -f $f ] && kill "$(cat $f)" 2>/dev/null || true
         rm -f $f
     done
 }
-shim() {
-    [ /tmp/ptyshim.so -nt "$here/ptyshim.c" ] || gcc -shared -fPIC -o /tmp/ptyshim.so "$here/ptyshim.c" -ldl
-}
 start() {
     stop
     shim
-    rm -f /tmp/zdev0.regs
-    socat pty,raw,echo=0,link=/dev/ttyUSB0 pty,raw,echo=0,link=/tmp/zdev0 & echo $! > /tmp/zdev0.socat.pid
-    for i in $(seq 50); do [ -e /tmp/zdev0 ] && [ -e /dev/ttyUSB0 ] && break; sleep 0.1; done
-    python3 "$here/slave.py" /tmp/zdev0 "$1" --address "${2:-1}" --dump /tmp/zdev0.regs & echo $! > /tmp/zdev0.slave.pid
+    rm -f $dev.regs
+    socat pty,raw,echo=0,link="$port" pty,raw,echo=0,link=$dev & echo $! > $dev.socat.pid
+    for i in $(seq 50); do [ -e $dev ] && [ -e "$port" ] && break; sleep 0.1; done
+    python3 "$here/slave.py" $dev "$1" --address "${2:-1}" --dump $dev.regs & echo $! > $dev.slave.pid
     sleep 0.3
 }
 case "$1" in
-    shim) [ /tmp/ptyshim.so -nt "$here/ptyshim.c" ] || gcc -shared -fPIC -o /tmp/ptyshim.so "$here/ptyshim.c" -ldl ;;
     start) start "$2" "$3" ;;
     stop) stop ;;
     shim) shim ;;
     run) start "$2"; shift 2; rc=0; LD_PRELOAD=/tmp/ptyshim.so MONO_IOMAP=all "$@" || rc=$?; stop; exit $rc ;;
-    *) echo "usage: $0 start REGFILE [ADDRESS] | stop | run REGFILE COMMAND..." >&2; exit 2 ;;
+    *) echo "usage: $0 start REGFILE [ADDRESS] | stop | shim | run REGFILE COMMAND..." >&2; exit 2 ;;
 esac
