@@ -53,25 +53,22 @@ namespace EasyT201DCH_HW2
         {
             if (Exists)
             {
-                if (Exists)
+                // Only the English setting changes the thread cultures; any other stored value
+                // leaves the current cultures in place.
+                if (IsEnglish)
                 {
-                    // Only the English setting changes the thread cultures; any other stored value
-                    // leaves the current cultures in place.
-                    if (IsEnglish)
-                    {
-                        // Both cultures are set so that number and date formatting and resource
-                        // lookup use the same language.
-                        Thread.CurrentThread.CurrentCulture = EngCulture;
-                        Thread.CurrentThread.CurrentUICulture = EngCulture;
-                    }
+                    // Both cultures are set so that number and date formatting and resource
+                    // lookup use the same language.
+                    Thread.CurrentThread.CurrentCulture = EngCulture;
+                    Thread.CurrentThread.CurrentUICulture = EngCulture;
                 }
-                else
+            }
+            else
+            {
+                if (Thread.CurrentThread.CurrentCulture.ThreeLetterISOLanguageName != ita)
                 {
-                    if (Thread.CurrentThread.CurrentCulture.ThreeLetterISOLanguageName != ita)
-                    {
-                        Thread.CurrentThread.CurrentCulture = EngCulture;
-                        Thread.CurrentThread.CurrentUICulture = EngCulture;
-                    }
+                    Thread.CurrentThread.CurrentCulture = EngCulture;
+                    Thread.CurrentThread.CurrentUICulture = EngCulture;
                 }
             }
         }

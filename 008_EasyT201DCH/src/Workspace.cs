@@ -58,23 +58,20 @@ namespace EasyT201DCH
         {
             if (Workspace.Exists)
             {
-                if (Workspace.Exists)
+                // With saved settings only English switches the thread; any other stored value
+                // leaves the culture Windows gave the thread in place.
+                if (IsEnglish)
                 {
-                    // This only ever switches the thread to English. In every other case the
-                    // culture Windows gave the thread stays in place.
-                    if (IsEnglish)
-                    {
-                        Thread.CurrentThread.CurrentCulture = EngCulture;
-                        Thread.CurrentThread.CurrentUICulture = EngCulture;
-                    }
+                    Thread.CurrentThread.CurrentCulture = EngCulture;
+                    Thread.CurrentThread.CurrentUICulture = EngCulture;
                 }
-                else 
+            }
+            else 
+            {
+                if (Thread.CurrentThread.CurrentCulture.ThreeLetterISOLanguageName != ita)
                 {
-                    if (Thread.CurrentThread.CurrentCulture.ThreeLetterISOLanguageName != ita)
-                    {
-                        Thread.CurrentThread.CurrentCulture = EngCulture;
-                        Thread.CurrentThread.CurrentUICulture = EngCulture;
-                    }
+                    Thread.CurrentThread.CurrentCulture = EngCulture;
+                    Thread.CurrentThread.CurrentUICulture = EngCulture;
                 }
             }
         }
