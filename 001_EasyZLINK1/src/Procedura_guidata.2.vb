@@ -100,6 +100,7 @@ Partial Public Class Procedura_guidata
             analo.scala(2) = clsINI.INI_LEGGI(f, xx, keyRemIOanalogicaScalaOutBegin, "")
             analo.scala(3) = clsINI.INI_LEGGI(f, xx, keyRemIOanalogicaScalaOutEnd, "")
             analo.fault = clsINI.INI_LEGGI(f, xx, keyRemIOanalogicaFault, "")
+            analo.faultMode = clsINI.INI_LEGGI(f, xx, KeyRemIOanalogicaFaultMode, "")
         Next
 
         cmbFunzEnabled = True
@@ -179,10 +180,11 @@ Partial Public Class Procedura_guidata
             clsINI.INI_SCRIVI(f, xx, keyRemIOanalogicaScalaOutBegin, analo.scala(2))
             clsINI.INI_SCRIVI(f, xx, keyRemIOanalogicaScalaOutEnd, analo.scala(3))
             clsINI.INI_SCRIVI(f, xx, keyRemIOanalogicaFault, analo.fault)
+            clsINI.INI_SCRIVI(f, xx, KeyRemIOanalogicaFaultMode, analo.faultMode)
         Next
     End Sub
 
-    Private Sub btnUpdateFirmware_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnUpdateFirmware_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRicercaAut.Click
         ' Starts the automatic port scan. Back and Next stay disabled while Timer7 runs it.
         stato = Statos.ConnettoreBluetooth
 
@@ -270,6 +272,8 @@ Partial Public Class Procedura_guidata
                 Return -1
             End If
         End If
+        serialCommProc.portClose()
+        Timer5.Stop()
         Return 0
     End Function
     ''' <summary>
@@ -349,6 +353,7 @@ Partial Public Class Procedura_guidata
                 'creare comando per invio bytes per accendere modbus in BL
                 If Not sendModbusToBL(False) Then
                     visualizzaMsg(My.Resources.Errore)
+                    sbloccaAggiornamento()
                     Exit Sub
                 End If
             End If
@@ -369,6 +374,7 @@ Partial Public Class Procedura_guidata
                 'give an error message
                 visualizzaMsg(My.Resources.Errore)
                 serialCommProc.CloseSerialPort()
+                sbloccaAggiornamento()
 
             Else
 

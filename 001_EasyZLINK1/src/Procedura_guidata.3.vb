@@ -275,6 +275,8 @@ Partial Public Class Procedura_guidata
         btnAvanti.Enabled = True
         btnIndietro.Enabled = True
         nuovaTab()
+        initStat()
+        Timer8.Start()
 
     End Sub
 
@@ -857,7 +859,7 @@ Partial Public Class Procedura_guidata
         TextBoxmsTimeoutBus.Text = TrackBarTimeoutBus.Value * 31.25
 
     End Sub
-    Private Sub btnRicercaMan_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnRicercaMan_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRicercaMan.Click
 
         'carichiamo la pagina della ricerca 
         stato = 11
@@ -915,7 +917,7 @@ Partial Public Class Procedura_guidata
 
   
    
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnUpgrade.Click
         stato = 14
         btnIndietro.Enabled = True
         btnAvanti.Enabled = False

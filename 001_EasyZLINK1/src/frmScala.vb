@@ -76,7 +76,7 @@ Public Class frmScala
 
     Private Sub set16s(ByRef n As NumericUpDown, ByVal v As Integer, ByVal b As Boolean)
         If n.Value > 32767 Then
-            n.Value = 65536 - n.Value
+            n.Value = -(65536 - n.Value)
         End If
         n.Maximum = 32767
         n.Minimum = -32768

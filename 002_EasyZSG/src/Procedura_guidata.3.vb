@@ -57,6 +57,13 @@ Partial Public Class Procedura_guidata
     Private ra_tent As Integer = 0
     Private ra_newAddr As Boolean = True
     Private offline As Boolean = False
+    Private fw As Integer = 0
+    Private mode As Integer = 0
+    Private ricautComs() As String = {}
+    Private ricautIndCom As Integer = 0
+    Private ricautAddr As Integer = 0
+    Private ricautBaud As Integer = 0
+    Private ricautParity As Integer = 0
 
     Private TabPage10 As DratefenTabPage = New DratefenTabPage
 
@@ -79,10 +86,10 @@ Partial Public Class Procedura_guidata
             Baud = Baud.Substring(0, Baud.IndexOf(" "))
 
             Dim Parity As System.IO.Ports.Parity
-            ' Parity index here: 0 is None, 1 is Even, anything else is Odd.
+            ' Parity index here: 0 is None, 2 is Even, anything else is Odd.
             If cmbModbusParity.SelectedIndex = 0 Then
                 Parity = System.IO.Ports.Parity.None
-            ElseIf cmbModbusParity.SelectedIndex = 1 Then
+            ElseIf cmbModbusParity.SelectedIndex = 2 Then
                 Parity = System.IO.Ports.Parity.Even
             Else
                 Parity = System.IO.Ports.Parity.Odd
@@ -138,9 +145,9 @@ Partial Public Class Procedura_guidata
             ' The high byte of register 3 holds the address and the low byte holds the parity
             ' index. Register 4 holds the baud index in its high byte and the delay in its low
             ' byte.
-            NumericUpDownModbusNewAddr.Value = data(0) / 256
+            NumericUpDownModbusNewAddr.Value = data(0) \ 256
             ComboBoxNewParity.SelectedIndex = data(0) And &HFF
-            ComboBoxNewBaud.SelectedIndex = data(1) / 256
+            ComboBoxNewBaud.SelectedIndex = data(1) \ 256
             NumericUpDownDelay.Value = data(1) And &HFF
 
             ReDim data(2)
@@ -317,11 +324,34 @@ Partial Public Class Procedura_guidata
         sendModbus(pBar3, True)
         btnChangeCfg.Enabled = True
         btnSendStrum.Enabled = True
+        ButtonSendConfigurationAndCell.Enabled = True
         pBar3.Value = 0
         pBar3.Visible = False
 
         nuovaTab()
 
+    End Sub
+    ''' <summary>
+    ''' Sends the configuration from step 15; "send and calibrate" then goes to step 13 or 14 by
+    ''' the mode and restarts the test polling.
+    ''' </summary>
+    Private Sub Btn_InviaCfg_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btn_InviaCfg.Click, ButtonSendConfigurationAndCell.Click
+        Btn_InviaCfg.Enabled = False
+        ButtonSendConfigurationAndCell.Enabled = False
+        pBar1.Value = 0
+        pBar1.Visible = True
+        Dim ok As Boolean = sendModbus(pBar1, True)
+        Btn_InviaCfg.Enabled = True
+        ButtonSendConfigurationAndCell.Enabled = True
+        pBar1.Value = 0
+        pBar1.Visible = False
+        If ok And sender Is ButtonSendConfigurationAndCell Then
+            stato = IIf(ComboBoxMode.SelectedIndex = 0, 13, 14)
+            stato14()
+            nuovaTab()
+            btnAvanti.Enabled = False
+            btnIndietro.Enabled = True
+        End If
     End Sub
     Private Sub btnChangeCfg_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnChangeCfg.Click
         stato = 3
@@ -341,7 +371,7 @@ Partial Public Class Procedura_guidata
             Return val
         End If
     End Function
-    Private Sub Timer4_Tick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Timer4_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Timer4.Tick
         Try
             Dim Baud As String
             Baud = cmbModbusBaud.Items(cmbModbusBaud.SelectedIndex)
@@ -406,7 +436,7 @@ Partial Public Class Procedura_guidata
             ' Register 1 is compared against the same 1008 and 2911 thresholds as fw. At 1008 or
             ' below, polarity is always shown as bipolar whatever register 2 holds.
             If VAL(0) > 1008 Then
-                If (VAL(1) = 0) Then
+                If ((VAL(1) And 1) = 0) Then
                     TextBoxADCPolarity.Text = My.Resources.Bipolar
                     valPositiveBipo = 0
                 Else
@@ -608,7 +638,7 @@ Partial Public Class Procedura_guidata
     End Sub
 
 
-    Private Sub ToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem1.Click
 
         ' The stored folder preselects the dialog. It is written back only when the user confirms.
         wkdir = clsINI.INI_LEGGI(inifile, sezGenerale, keyWkDir, "")
@@ -632,14 +662,22 @@ Partial Public Class Procedura_guidata
         btnIndietro.Enabled = False
         btnAvanti.Enabled = False
     End Sub
-    Private Sub btnHelp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnRicercaMan_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRicercaMan.Click
+        stato = 11
+        Timer2_action()
+        Timer2.Start()
+        nuovaTab()
+        btnIndietro.Enabled = True
+        btnAvanti.Enabled = True
+    End Sub
+    Private Sub btnHelp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnHelp.Click, HelpToolStripMenuItem.Click
         showHelp()
     End Sub
     ''' <summary>
     ''' Stops the status polling, automatic search and port refresh timers before returning to state
     ''' 1.
     ''' </summary>
-    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonHome.Click
         Timer4.Stop()
         Timer3.Stop()
         Timer2.Stop()
@@ -663,6 +701,15 @@ Partial Public Class Procedura_guidata
         v = New Version(s.Substring(1, 1), s.Substring(2, 1), s.Substring(3, 1), 0)
         Return v
     End Function
+    Private Sub AggiornamentoToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AggiornamentoToolStripMenuItem.Click
+        checkVersione()
+    End Sub
+    Private Sub LinguaToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LinguaToolStripMenuItem.Click
+        cambiaLingua(True)
+    End Sub
+    Private Sub EsciToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EsciToolStripMenuItem.Click
+        Me.Close()
+    End Sub
     Private Sub checkVersione()
         Dim v As Version = Nothing
         Dim url As String = ""
@@ -797,6 +844,41 @@ Partial Public Class Procedura_guidata
         Timer4.Stop()
         GetTareRAM()
         Timer4.Start()
+    End Sub
+
+    ''' <summary>
+    ''' Polling is paused while the zero or the known weight is stored in FLASH.
+    ''' </summary>
+    Private Sub ButtonGetTareFLASH_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonGetTareFLASHUNKNOWN.Click, ButtonGetTareKnown.Click
+        Timer4.Stop()
+        GetTareFLASH()
+        Timer4.Start()
+    End Sub
+    Private Sub ButtonGetKnown_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonGetKnown.Click
+        Timer4.Stop()
+        GetFullScaleFLASH()
+        Timer4.Start()
+    End Sub
+    ''' <summary>
+    ''' Mode 0 calibrates without a known weight (step 13), any other mode with one (step 14).
+    ''' </summary>
+    Private Sub ButtonCellCalibration_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonCellCalibration.Click
+        stato = IIf(mode = 0, 13, 14)
+        nuovaTab()
+        btnAvanti.Enabled = False
+        btnIndietro.Enabled = True
+    End Sub
+    ''' <summary>
+    ''' Ends the calibration: polling stops, the port is closed and the wizard goes on to step 6.
+    ''' </summary>
+    Private Sub ButtonEndCal_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonEndCalWith.Click, ButtonEndCalWithout.Click
+        Timer4.Stop()
+        If mCom.Serial_isOpen Then mCom.Serial_Close()
+        stato = 6
+        stato6()
+        nuovaTab()
+        btnAvanti.Enabled = False
+        btnIndietro.Enabled = True
     End Sub
 
     ''' <summary>

@@ -148,7 +148,7 @@ Partial Public Class Procedura_guidata
 
     End Sub
 
-    Private Sub btnAvanti_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnAvanti_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAvanti.Click
 
         ' Forward order is 0, 1, 3, 4, 5, 16, 12, 15, 6. From any state without a branch, stato is
         ' unchanged and nuovaTab just reloads the same page.
@@ -159,6 +159,7 @@ Partial Public Class Procedura_guidata
             txtStato.Text = My.Resources.StNonConnesso
         ElseIf stato = 3 Then
             stato = 4
+            stato4()
             btnIndietro.Enabled = True
             btnAvanti.Enabled = True
         ElseIf stato = 4 Then
@@ -388,10 +389,10 @@ Partial Public Class Procedura_guidata
             TextBox0Out.Text = "4"
             TextBoxUnitMis100Out.Text = "mA"
             TextBoxUnitMis0Out.Text = "mA"
-
-            TextBoxUnitMeasOut100.Text = ComboBoxMeasureUnit.SelectedItem
-            TextBoxUnitMeasOut0.Text = ComboBoxMeasureUnit.SelectedItem
         End If
+
+        TextBoxUnitMeasOut100.Text = ComboBoxMeasureUnit.SelectedItem
+        TextBoxUnitMeasOut0.Text = ComboBoxMeasureUnit.SelectedItem
 
     End Sub
 
@@ -564,7 +565,7 @@ Partial Public Class Procedura_guidata
 
     End Sub
 
-    Private Sub Timer2_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Timer2_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer2.Tick
 
         Timer2_action()
 
@@ -614,7 +615,7 @@ Partial Public Class Procedura_guidata
 
                 Dim msw As Integer
 
-                msw = CInt(reply(0) / 256)
+                msw = reply(0) \ 256
 
                 ' se è la versione 23, PCC_ver
                 If msw = 23 Then
@@ -701,7 +702,7 @@ Partial Public Class Procedura_guidata
         End Try
     End Function
 
-    Private Sub btnIndietro_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnIndietro_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnIndietro.Click
 
         ' Back from a state without a branch leaves stato unchanged. State 2 has none, and Back is
         ' disabled during the search.
@@ -823,7 +824,7 @@ Partial Public Class Procedura_guidata
         End If
     End Sub
 
-    Private Sub Timer3_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Timer3_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer3.Tick
 
         Dim tmp As String
         Dim tmp1 As String
@@ -939,11 +940,10 @@ Partial Public Class Procedura_guidata
 
     Private Sub btnNuovaCfg_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNuovaCfg.Click
         stato = 3
+        loadCfgDefFromFile()
         stato3()
         btnIndietro.Enabled = True
         btnAvanti.Enabled = True
-
-        loadCfgDefFromFile()
 
         nuovaTab()
     End Sub

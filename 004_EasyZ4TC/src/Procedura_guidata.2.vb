@@ -59,7 +59,30 @@ Partial Public Class Procedura_guidata
 #End Region
 
 #Region "FORM_LOAD"
-    Private Sub Procedura_guidata_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    Public Sub New()
+
+        ' The INI file lives in the user's Documents folder under two fixed subfolders.
+        inifile = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments)
+        inifile = Path.Combine(inifile, "Dratefen")
+        inifile = Path.Combine(inifile, "Easy_Z_4TC")
+        inifile = Path.Combine(inifile, "Easy_Z_4TC.ini")
+
+        ' The culture is set before InitializeComponent so localized resources load in that
+        ' language. An unknown culture name throws and falls back to "en".
+        Try
+            cult = clsINI.INI_LEGGI(inifile, sezGenerale, keyLang, "en")
+            System.Threading.Thread.CurrentThread.CurrentCulture = System.Globalization.CultureInfo.CreateSpecificCulture(cult)
+            System.Threading.Thread.CurrentThread.CurrentUICulture = System.Globalization.CultureInfo.CreateSpecificCulture(cult)
+        Catch ex As Exception
+            cult = "en"
+            System.Threading.Thread.CurrentThread.CurrentCulture = System.Globalization.CultureInfo.CreateSpecificCulture(cult)
+            System.Threading.Thread.CurrentThread.CurrentUICulture = System.Globalization.CultureInfo.CreateSpecificCulture(cult)
+        End Try
+
+        InitializeComponent()
+    End Sub
+
+    Private Sub Procedura_guidata_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         'Crezione della schede di impostazione.
         ReDim tabs(0 To (TabControl1.TabCount - 1))
         ' This always takes page 0 and then removes it. The pages therefore land in tabs in

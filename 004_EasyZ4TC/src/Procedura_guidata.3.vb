@@ -18,13 +18,13 @@ Partial Public Class Procedura_guidata
 
     ' In chiusura verifica se la porta modbus è ancora aperta e la chiude !
 
-    Private Sub Procedura_guidata_FormClosed(sender As Object, e As FormClosedEventArgs)
+    Private Sub Procedura_guidata_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
         ' checkConnected leaves the port open after a successful probe, so it may still be open
         ' when the form closes.
         If mCom.Serial_isOpen Then mCom.Serial_Close()
     End Sub
 
-    Private Sub btnAvanti_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnAvanti_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAvanti.Click
         If stato = 0 Then
             'Stato introduzione -> stato non connesso
             stato = 1
@@ -245,7 +245,7 @@ Partial Public Class Procedura_guidata
         End If
     End Sub
 
-    Private Sub Timer2_Tick(sender As Object, e As EventArgs)
+    Private Sub Timer2_Tick(sender As Object, e As EventArgs) Handles Timer2.Tick
         'ricerca manuale si collegamenti
         Timer2_action()
     End Sub
@@ -276,10 +276,8 @@ Partial Public Class Procedura_guidata
             Dim ris(-1) As Integer
             ris = mRtu.Read_Holding_Registers(0, 1)
             If ris.Length = 1 Then
-                ' CInt rounds to nearest (ties to even) instead of dropping the low byte, so any
-                ' register value from 1408 to 1664 (0x0580 to 0x0680) gives ft = 6 here, not only
-                ' values whose high byte is 6.
-                Dim ft As Integer = CInt(ris(0) / 256)
+                ' The device type is the high byte of register 0.
+                Dim ft As Integer = ris(0) \ 256
                 ' On success the port is left open with these settings; check_fw_rel and
                 ' FormClosed close it later.
                 If ft = 6 Then Return True
@@ -335,7 +333,7 @@ Partial Public Class Procedura_guidata
     End Function
 
     ' Back button
-    Private Sub btnIndietro_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnIndietro_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnIndietro.Click
         If stato = 0 Then
             ' introduzione -> introduzione
             stato = 0
@@ -434,7 +432,7 @@ Partial Public Class Procedura_guidata
     End Sub
 
     ' stato 2  ricerca aut connessioni
-    Private Sub Timer3_Tick(sender As System.Object, e As System.EventArgs)
+    Private Sub Timer3_Tick(sender As System.Object, e As System.EventArgs) Handles Timer3.Tick
         ' The probe blocks for up to two 300 ms attempts, so the timer is stopped for the whole
         ' tick and started again only when the search goes on; otherwise ticks would stack.
         Timer3.Stop()
@@ -575,7 +573,7 @@ Partial Public Class Procedura_guidata
         c.SelectedIndex = CInt(s1)
     End Sub
 
-    Private Sub btnLoadFile_Click(sender As Object, e As EventArgs)
+    Private Sub btnLoadFile_Click(sender As Object, e As EventArgs) Handles btnLoadFile.Click
         Try
             Dim OFDLoadCfgFile As New OpenFileDialog
             OFDLoadCfgFile.CheckFileExists = True
@@ -612,5 +610,178 @@ Partial Public Class Procedura_guidata
             visualizzaMsgErrore(My.Resources.ErrLoadFile, ex)
         End Try
     End Sub
+
+#Region "GESTORE TASTI NAVIGAZIONE"
+    Private Sub Timer2_action()
+        Try
+
+            ' The previous index is restored after the list is rebuilt. If the list has shrunk
+            ' below it, the exception is swallowed and the combo is left with no selection.
+            Dim ii As Int32 = cmbModbusCom.SelectedIndex
+
+            Dim ss As String() = mCom.Get_Serial
+            ' Culture sort then reverse gives descending order.
+            System.Array.Sort(Of String)(ss)
+            System.Array.Reverse(ss)
+            cmbModbusCom.Items.Clear()
+
+            Dim i As Int32
+            For i = 0 To ss.Length - 1
+                cmbModbusCom.Items.Add(ss(i))
+            Next
+
+
+            If ss.Length > 0 Then cmbModbusCom.SelectedIndex = ii
+
+        Catch ex As Exception
+        End Try
+    End Sub
+
+    Private Sub btnRicercaMan_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRicercaMan.Click
+
+        'carichiamo la pagina della ricerca 
+        stato = 11
+        nuovaTab()
+        btnIndietro.Enabled = True
+        btnAvanti.Enabled = True
+
+        setOffline(True)
+
+        Timer2_action()
+        If (cmbModbusCom.Items.Count > 0) Then cmbModbusCom.SelectedIndex = 0
+        Timer2.Start()
+    End Sub
+
+    Private Sub btnStopRicAut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnStopRicAut.Click
+        Timer3.Stop()
+        stato = 1
+        txtStato.Text = My.Resources.StNonConnesso
+        nuovaTab()
+        btnIndietro.Enabled = False
+        btnAvanti.Enabled = False
+    End Sub
+
+    Private Sub btnModCfg_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnModCfg.Click
+        stato = 8
+        btnAvanti.Enabled = False
+        btnIndietro.Enabled = True
+        nuovaTab()
+    End Sub
+
+    Private Sub ButtonTornaMenuCfg_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonTornaMenuCfg.Click
+        stato = 7
+        btnAvanti.Enabled = False
+        btnIndietro.Enabled = True
+        nuovaTab()
+    End Sub
+
+    ''' <summary>
+    ''' Stops the status polling, automatic search and port refresh timers before returning to state
+    ''' 1.
+    ''' </summary>
+    Private Sub ButtonHome_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonHome.Click
+        Timer4.Stop()
+        Timer3.Stop()
+        Timer2.Stop()
+        stato = 1
+        txtStato.Text = My.Resources.StNonConnesso
+        btnAvanti.Enabled = True
+        btnIndietro.Enabled = True
+        nuovaTab()
+    End Sub
+
+    Private Sub btnHelp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnHelp.Click, HelpToolStripMenuItem1.Click
+        showHelp()
+    End Sub
+#End Region
+
+#Region "GESTIONE MENU"
+    Private Sub ExitToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExitToolStripMenuItem.Click
+        Me.Close()
+    End Sub
+
+    Private Sub LinguaToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LinguaToolStripMenuItem1.Click
+        cambiaLingua(True)
+    End Sub
+
+    Private Sub ControllaAggiornamentoToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ControllaAggiornamentoToolStripMenuItem1.Click
+        checkVersione()
+    End Sub
+
+    ''' <summary>
+    ''' Characters 1, 2 and 3 become major, minor and build, character 0 is skipped, and revision is
+    ''' 0. For example, "v123" gives 1.2.3.0.
+    ''' </summary>
+    Private Function convertVersionDratefen(ByVal s As String) As Version
+        Dim v As Version
+        v = New Version(s.Substring(1, 1), s.Substring(2, 1), s.Substring(3, 1), 0)
+        Return v
+    End Function
+
+    ''' <summary>
+    ''' Reads the update feed named by the UPDATE setting: its root element must be named as the
+    ''' UPDATE-NAME setting, with "version" and "url" elements inside.
+    ''' </summary>
+    Private Sub checkVersione()
+        Dim v As Version = Nothing
+        Dim url As String = ""
+        Try
+            Dim strUrl As String
+            strUrl = clsINI.INI_LEGGI(inifile, sezGenerale, keyUpdate, "")
+            Dim objXml As New Xml.XmlTextReader(strUrl)
+            objXml.DtdProcessing = Xml.DtdProcessing.Ignore
+
+            objXml.MoveToContent()
+            Dim elmName As String = ""
+            If objXml.NodeType = Xml.XmlNodeType.Element And objXml.Name = clsINI.INI_LEGGI(inifile, sezGenerale, keyUpdateName, "") Then
+                While (objXml.Read())
+                    If (objXml.NodeType = Xml.XmlNodeType.Element) Then
+                        elmName = objXml.Name
+                    ElseIf (objXml.NodeType = Xml.XmlNodeType.Text And objXml.HasValue) Then
+                        If (elmName = "version") Then
+                            v = convertVersionDratefen(objXml.Value)
+                        ElseIf (elmName = "url") Then
+                            url = objXml.Value
+                        End If
+                    End If
+                End While
+            End If
+
+            objXml.Close()
+            Dim assemblyVersion As Version = System.Reflection.Assembly.GetExecutingAssembly().GetName().Version
+            If (assemblyVersion.CompareTo(v) < 0) Then
+                'c'é una nuova versione
+                If visualizzaConfermaMsg(My.Resources.nuovaVersione) Then
+                    If url.StartsWith("http://", StringComparison.OrdinalIgnoreCase) Or url.StartsWith("https://", StringComparison.OrdinalIgnoreCase) Then
+                        Process.Start(url)
+                    End If
+                End If
+            Else
+                visualizzaMsg(My.Resources.versioneAggiornata)
+            End If
+
+        Catch ex As Exception
+            visualizzaMsgErrore(My.Resources.Aggiornamento, ex)
+        End Try
+
+    End Sub
+
+    Private Sub showHelp()
+        'Start the corresponding help page.
+        Dim strHelp As String
+        Dim app As String = Path.Combine(Path.GetDirectoryName(Application.ExecutablePath), My.Resources.HelpFile)
+
+        Try
+            ' The help keyword is looked up in a section per culture, keyed by the wizard state
+            ' number. If that lookup or the keyword call fails, the help file opens without a
+            ' keyword.
+            strHelp = clsINI.INI_LEGGI(inifile, sezHelp & cult, String.Format("{0}", stato), "")
+            Help.ShowHelp(Me, app, HelpNavigator.KeywordIndex, strHelp)
+        Catch ex As Exception
+            Help.ShowHelp(Me, app)
+        End Try
+
+    End Sub
+#End Region
 
 End Class

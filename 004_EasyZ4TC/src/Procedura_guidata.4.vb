@@ -225,7 +225,7 @@ Partial Public Class Procedura_guidata
     ''' either path. On success the wizard goes to state 9 with cmbMBon reset to its first item. On
     ''' failure it goes back to state 1, marked not connected.
     ''' </summary>
-    Private Sub btnLoadStrum_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnLoadStrum_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnLoadStrum.Click
         btnLoadFile.Enabled = False
         btnLoadStrum.Enabled = False
         pBar2.Value = 0
@@ -272,11 +272,11 @@ Partial Public Class Procedura_guidata
             sp = sp.Substring(0, sp.IndexOf(" "))
 
             Dim pa As System.IO.Ports.Parity
-            ' Parity index mapping here is 0 = None, 1 = Even, anything else = Odd.
+            ' Parity index mapping here is 0 = None, 2 = Even, anything else = Odd.
             If (cmbModbusParity.SelectedIndex = 0) Then
                 pa = System.IO.Ports.Parity.None
             Else
-                If (cmbModbusParity.SelectedIndex = 1) Then
+                If (cmbModbusParity.SelectedIndex = 2) Then
                     pa = System.IO.Ports.Parity.Even
                 Else
                     pa = System.IO.Ports.Parity.Odd
@@ -378,7 +378,7 @@ Partial Public Class Procedura_guidata
         visualizzaMsgErrore(My.Resources.ReadErr, ex)
     End Sub
 
-    Private Sub btnSendStrum_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnSendStrum_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSendStrum.Click
         ' If offline and no module is found, the wizard returns to state 1. Both serial selectors
         ' are reset to their first item, and the search runs once at once before Timer2 keeps
         ' repeating it.
@@ -411,7 +411,7 @@ Partial Public Class Procedura_guidata
         nuovaTab()
     End Sub
 
-    Private Sub btnChangeCfg_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnChangeCfg_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnChangeCfg.Click
         stato = 3
         nuovaTab()
         btnIndietro.Enabled = True
@@ -435,7 +435,7 @@ Partial Public Class Procedura_guidata
     ''' flags. Any exception just closes the port and ends this tick without a message, so the next
     ''' tick tries again.
     ''' </summary>
-    Private Sub Timer4_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Timer4_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer4.Tick
         Try
             Dim sp As String = cmbModbusBaud.Items(cmbModbusBaud.SelectedIndex)
             sp = sp.Substring(0, sp.IndexOf(" "))
@@ -726,7 +726,7 @@ Partial Public Class Procedura_guidata
         End Try
     End Sub
 
-    Private Sub Procedura_guidata_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub Procedura_guidata_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         ' Closing is cancelled unless the user confirms.
         If (visualizzaConfermaMsg(My.Resources.FinePrg) = False) Then
             e.Cancel = True
@@ -737,5 +737,43 @@ Partial Public Class Procedura_guidata
         ' Leaves only the File menu item in the menu strip.
         Me.MenuStrip1.Items.Clear()
         Me.MenuStrip1.Items.AddRange(New ToolStripItem() {Me.FileToolStripMenuItem1})
+    End Sub
+
+    Private Sub Btn_InviaCfg_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btn_InviaCfg.Click
+        Btn_InviaCfg.Enabled = False
+        btnSaveCfgFile.Enabled = False
+        ButtonTornaMenuCfg.Enabled = False
+        pBar1.Value = 0
+        pBar1.Visible = True
+        sendModbus(pBar1)
+        Btn_InviaCfg.Enabled = True
+        btnSaveCfgFile.Enabled = True
+        ButtonTornaMenuCfg.Enabled = True
+        pBar1.Value = 0
+        pBar1.Visible = False
+    End Sub
+
+    Private Sub btnSendMultipleStrum_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSendMultipleStrum.Click
+        stato = 17
+        nuovaTab()
+        btnIndietro.Enabled = True
+        btnAvanti.Enabled = False
+        pBarMult.Value = 0
+        pBarMult.Visible = False
+    End Sub
+
+    ''' <summary>
+    ''' Sends the configuration to the module connected now and gives it the address set on this
+    ''' page (numAddrSendMult), so that each clone gets its own address.
+    ''' </summary>
+    Private Sub btn_sendClone_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_sendClone.Click
+        btn_sendClone.Enabled = False
+        pBarMult.Value = 0
+        pBarMult.Visible = True
+        NumericUpDownModbusNewAddr.Value = numAddrSendMult.Value
+        sendModbus(pBarMult)
+        btn_sendClone.Enabled = True
+        pBarMult.Value = 0
+        pBarMult.Visible = False
     End Sub
 End Class

@@ -362,21 +362,20 @@ Partial Public Class Procedura_guidata
     Private flag_test_configurazione As Boolean
 
     ''' <summary>
-    ''' Public, so any code holding the form can change it. It is Nothing until assigned.
+    ''' Public, so any code holding the form can change it. Sub New sets it to the user's
+    ''' settings file.
     ''' </summary>
     Public inifile As String
 
 
     ''' <summary>
-    ''' Nothing until created. It is not declared WithEvents, so no Handles clause can target events
-    ''' of this field.
+    ''' It is not declared WithEvents, so no Handles clause can target events of this field.
     ''' </summary>
-    Private mCom As clsSeriale
+    Private mCom As New clsSeriale
     ''' <summary>
-    ''' Nothing until created. It is not declared WithEvents, so no Handles clause can target events
-    ''' of this field.
+    ''' It is not declared WithEvents, so no Handles clause can target events of this field.
     ''' </summary>
-    Private mRtu As clsModbus
+    Private mRtu As New clsModbus
 
     ''' <summary>
     ''' Typed as TabPage, and Nothing until the array is created or assigned.
@@ -399,24 +398,23 @@ Partial Public Class Procedura_guidata
     Private ricautAddr As Integer
 
     ''' <summary>
-    ''' This String and the Key fields below are Nothing until assigned. Calling a String method on
-    ''' one before then throws NullReferenceException.
+    ''' Section and key names inside the configuration files (*.z4tc and default.z4tc).
     ''' </summary>
-    Private sezMain As String
-    Private KeyInputType1 As String
-    Private KeyInputType2 As String
-    Private KeyInputType3 As String
-    Private KeyInputType4 As String
-    Private KeyFilt1 As String
-    Private KeyFilt2 As String
-    Private KeyFilt3 As String
-    Private KeyFilt4 As String
-    Private KeySpeedConv As String
-    Private keyModConfiguration As String
-    Private keyModAddr As String
-    Private keyModBaud As String
-    Private keyModParity As String
-    Private keyModResponse As String
+    Private sezMain As String = "CONFIGURATION"
+    Private KeyInputType1 As String = "INPUT TYPE 1"
+    Private KeyInputType2 As String = "INPUT TYPE 2"
+    Private KeyInputType3 As String = "INPUT TYPE 3"
+    Private KeyInputType4 As String = "INPUT TYPE 4"
+    Private KeyFilt1 As String = "FILTER 1"
+    Private KeyFilt2 As String = "FILTER 2"
+    Private KeyFilt3 As String = "FILTER 3"
+    Private KeyFilt4 As String = "FILTER 4"
+    Private KeySpeedConv As String = "CONVERSION SPEED"
+    Private keyModConfiguration As String = "MODBUS CONFIGURATION"
+    Private keyModAddr As String = "MODBUS ADDRESS"
+    Private keyModBaud As String = "MODBUS BAUD"
+    Private keyModParity As String = "MODBUS PARITY"
+    Private keyModResponse As String = "MODBUS RESPONSE"
 
     ''' <summary>
     ''' VALIs is Nothing until it is ReDim'd or assigned. dimVALIS is a separate Integer and does
@@ -432,10 +430,11 @@ Partial Public Class Procedura_guidata
     Private wkdir As String
 
     ''' <summary>
-    ''' Fields, so they keep their values between calls. ra_values is Nothing until assigned, the
-    ''' Integers start at 0, and ra_newAddr starts False.
+    ''' Fields, so they keep their values between calls. Each ra_values entry is
+    ''' "baudIndex,parityIndex,min-max": 9600, 19200, 2400 and 38400 bps, no parity, addresses 1-15.
+    ''' The Integers start at 0, and ra_newAddr starts False.
     ''' </summary>
-    Private ra_values() As String
+    Private ra_values() As String = {"3,0,1-15", "4,0,1-15", "1,0,1-15", "5,0,1-15"}
     Private ra_index As Integer
     Private ra_addr As Integer
     Private ra_addr_max As Integer

@@ -1,0 +1,35 @@
+Imports EasyZLINK1
+
+''' <summary>Start, wizard navigation, closing and the menus (issue 5, jobs 1 and 6).</summary>
+<Collection("device")>
+Public Class AvvioTests
+
+    <Fact>
+    Public Sub Avvio_navigazione_e_chiusura()
+        Using u As New Ui()
+            Assert.Same(u.F.TabPage35, u.Pagina)
+            Assert.StartsWith("VER ", u.F.Label_version.Text)
+            Assert.False(u.F.btnIndietro.Enabled)
+            u.F.btnAvanti.PerformClick()
+            Assert.Same(u.F.TabPage30, u.Pagina)
+            Assert.True(u.F.btnRicercaAut.Visible)
+            u.F.btnIndietro.PerformClick()
+            Assert.Same(u.F.TabPage35, u.Pagina)
+            u.F.btnAvanti.PerformClick()
+            u.F.btnOffline.PerformClick()
+            Assert.Same(u.F.TabPage8, u.Pagina)
+            u.F.ButtonHome.PerformClick()
+            Assert.Same(u.F.TabPage30, u.Pagina)
+
+            ' Closing asks first: Cancel keeps the program open, OK closes it.
+            u.Conferma = False
+            u.F.EsciToolStripMenuItem.PerformClick()
+            Ui.Pompa(300)
+            Assert.True(u.F.Visible)
+            u.Conferma = True
+            u.F.EsciToolStripMenuItem.PerformClick()
+            Assert.True(Ui.Attendi(Function() Not u.F.Visible))
+            Assert.Equal(2, u.Messaggi.Count)
+        End Using
+    End Sub
+End Class
