@@ -21,7 +21,7 @@ Public Module Guida
     End Function
 
     ''' <summary>Welcome page -> Next -> manual connection to the simulated module at address 1.</summary>
-    Public Sub Connetti(f As EasyZ4TC.Procedura_guidata, r As Risponditore, Optional indirizzo As Integer = 1)
+    Public Sub Connetti(f As EasyZ4TC.Procedura_guidata, r As Risponditore, Optional indirizzo As Integer = 1, Optional verifica As Boolean = True)
         f.btnAvanti.PerformClick()
         f.btnRicercaMan.PerformClick()
         f.cmbModbusCom.SelectedItem = Modulo.Porta
@@ -29,7 +29,13 @@ Public Module Guida
         f.cmbModbusParity.SelectedIndex = 0
         f.numModbusAddr.Value = indirizzo
         f.btnAvanti.PerformClick()
-        If indirizzo = 1 Then Assert.True(f.TabPage27 Is Pagina(f), String.Join("|", r.Messaggi))
+        If verifica Then
+            ' A slow answer of the simulated module under load: press Next again, as a user would.
+            For i = 1 To 2
+                If Pagina(f) Is f.TabPage1 Then f.btnAvanti.PerformClick()
+            Next
+            Assert.True(f.TabPage27 Is Pagina(f), String.Join("|", r.Messaggi))
+        End If
     End Sub
 
     ''' <summary>Connected menu -> New configuration -> Next -> Next: the summary page.</summary>

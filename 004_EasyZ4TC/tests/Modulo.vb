@@ -46,6 +46,21 @@ Public Class Modulo
             File.WriteAllLines(nome, righe)
         End If
         Device("start " & nome & " " & indirizzo)
+        ' The slave may take a moment to start: wait until it answers.
+        Dim seriale As New Controlli.clsSeriale()
+        Dim rtu As New Controlli.clsModbus() With {.Address = indirizzo, .Timeout = 300}
+        rtu.Modbus_setSerial(seriale)
+        Dim fine = DateTime.Now.AddSeconds(10)
+        Do While DateTime.Now < fine
+            Try
+                seriale.Serial_Open(Porta, 9600, IO.Ports.Parity.None, 8, IO.Ports.StopBits.One, 300, IO.Ports.Handshake.None)
+                If rtu.Read_Holding_Registers(0, 1).Length = 1 Then Exit Do
+            Catch ex As IOException
+                Threading.Thread.Sleep(100)
+            Finally
+                seriale.Serial_Close()
+            End Try
+        Loop
     End Sub
 
     Private Shared Sub Device(argomenti As String)
