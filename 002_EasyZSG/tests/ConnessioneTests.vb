@@ -58,7 +58,7 @@ Public Class ConnessioneTests
         Using r As New Risponditore()
             Dim f = Apri()
             Try
-                Connetti(f, r, indirizzo)
+                Connetti(f, r, indirizzo, False)
                 If accettato Then
                     Assert.Same(f.TabPage27, Pagina(f))
                 Else

@@ -120,7 +120,7 @@ Public Class Risponditore
             If TypeOf f Is EasyZSG.frmVisualizzaMessaggio AndAlso f.Visible Then
                 Dim m = DirectCast(f, EasyZSG.frmVisualizzaMessaggio)
                 Messaggi.Add(m.lblMessaggio.Text)
-                If Risposta = DialogResult.OK Then m.btnOK.PerformClick() Else m.btnAnnulla.PerformClick()
+                If Risposta = DialogResult.OK OrElse Not m.btnAnnulla.Visible Then m.btnOK.PerformClick() Else m.btnAnnulla.PerformClick()
             ElseIf f.GetType().Name = "DialogForm" AndAlso f.Visible Then
                 ' Mono's file and folder dialogs: the file name goes into the editable combo.
                 Dialoghi += 1
@@ -210,7 +210,7 @@ Public Module Aiuti
     End Sub
 
     ''' <summary>Manual connection to the simulated device: step 11, port, Forward.</summary>
-    Public Sub Connetti(f As EasyZSG.Procedura_guidata, r As Risponditore, Optional indirizzo As Integer = 1)
+    Public Sub Connetti(f As EasyZSG.Procedura_guidata, r As Risponditore, Optional indirizzo As Integer = 1, Optional verifica As Boolean = True)
         f.btnAvanti.PerformClick()
         f.btnRicercaMan.PerformClick()
         f.cmbModbusCom.SelectedItem = Dispositivo.Porta
@@ -219,5 +219,6 @@ Public Module Aiuti
         f.numModbusAddr.Value = indirizzo
         f.btnAvanti.PerformClick()
         Pompa(300)
+        If verifica Then Assert.True(Pagina(f) Is f.TabPage27, "not connected: " & String.Join(" | ", r.Messaggi))
     End Sub
 End Module
