@@ -434,20 +434,19 @@ Partial Public Class Procedura_guidata
     End Function
 
     ''' <summary>
-    ''' Legge il file delle versioni indicato dall'ini (UPDATE; di base update.xml accanto al
-    ''' programma), con radice UPDATE-NAME (di base "update"), e lo confronta con la versione del
-    ''' programma.
+    ''' Legge il file delle versioni indicato dall'ini (UPDATE), con radice UPDATE-NAME, e lo
+    ''' confronta con la versione del programma.
     ''' </summary>
     Private Sub checkVersione()
         Dim v As Version = Nothing
         Dim url As String = ""
         Try
-            Dim strUrl As String = clsINI.INI_LEGGI(inifile, sezGenerale, keyUpdate, Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "update.xml"))
+            Dim strUrl As String = clsINI.INI_LEGGI(inifile, sezGenerale, keyUpdate, "")
             Dim objXml As New XmlTextReader(strUrl)
             objXml.DtdProcessing = DtdProcessing.Ignore
             objXml.MoveToContent()
             Dim elmName As String = ""
-            If objXml.NodeType = XmlNodeType.Element And objXml.Name = clsINI.INI_LEGGI(inifile, sezGenerale, keyUpdateName, "update") Then
+            If objXml.NodeType = XmlNodeType.Element And objXml.Name = clsINI.INI_LEGGI(inifile, sezGenerale, keyUpdateName, "") Then
                 While objXml.Read()
                     If objXml.NodeType = XmlNodeType.Element Then
                         elmName = objXml.Name

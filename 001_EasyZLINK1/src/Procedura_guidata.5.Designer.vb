@@ -989,14 +989,14 @@ Partial Class Procedura_guidata
         '
         'UcZLINKlistDigitali
         '
-        Me.UcZLINKlistDigitali.Location = New System.Drawing.Point(20, 35)
+        Me.UcZLINKlistDigitali.Location = New System.Drawing.Point(5, 35)
         Me.UcZLINKlistDigitali.Name = "UcZLINKlistDigitali"
-        Me.UcZLINKlistDigitali.Size = New System.Drawing.Size(590, 327)
+        Me.UcZLINKlistDigitali.Size = New System.Drawing.Size(760, 300)
         Me.UcZLINKlistDigitali.TabIndex = 55
         '
         'btnDigAdd
         '
-        Me.btnDigAdd.Location = New System.Drawing.Point(625, 35)
+        Me.btnDigAdd.Location = New System.Drawing.Point(20, 350)
         Me.btnDigAdd.Name = "btnDigAdd"
         Me.btnDigAdd.Size = New System.Drawing.Size(120, 36)
         Me.btnDigAdd.TabIndex = 56
@@ -1005,7 +1005,7 @@ Partial Class Procedura_guidata
         '
         'btnDigModifica
         '
-        Me.btnDigModifica.Location = New System.Drawing.Point(625, 80)
+        Me.btnDigModifica.Location = New System.Drawing.Point(150, 350)
         Me.btnDigModifica.Name = "btnDigModifica"
         Me.btnDigModifica.Size = New System.Drawing.Size(120, 36)
         Me.btnDigModifica.TabIndex = 57
@@ -1014,7 +1014,7 @@ Partial Class Procedura_guidata
         '
         'btnDigDel
         '
-        Me.btnDigDel.Location = New System.Drawing.Point(625, 125)
+        Me.btnDigDel.Location = New System.Drawing.Point(280, 350)
         Me.btnDigDel.Name = "btnDigDel"
         Me.btnDigDel.Size = New System.Drawing.Size(120, 36)
         Me.btnDigDel.TabIndex = 58
@@ -1023,7 +1023,7 @@ Partial Class Procedura_guidata
         '
         'btnDigSu
         '
-        Me.btnDigSu.Location = New System.Drawing.Point(625, 170)
+        Me.btnDigSu.Location = New System.Drawing.Point(410, 350)
         Me.btnDigSu.Name = "btnDigSu"
         Me.btnDigSu.Size = New System.Drawing.Size(120, 36)
         Me.btnDigSu.TabIndex = 59
@@ -1032,7 +1032,7 @@ Partial Class Procedura_guidata
         '
         'btnDigGiu
         '
-        Me.btnDigGiu.Location = New System.Drawing.Point(625, 215)
+        Me.btnDigGiu.Location = New System.Drawing.Point(540, 350)
         Me.btnDigGiu.Name = "btnDigGiu"
         Me.btnDigGiu.Size = New System.Drawing.Size(120, 36)
         Me.btnDigGiu.TabIndex = 60
@@ -1049,14 +1049,14 @@ Partial Class Procedura_guidata
         '
         'UcZLINKlistAnalogiche
         '
-        Me.UcZLINKlistAnalogiche.Location = New System.Drawing.Point(20, 35)
+        Me.UcZLINKlistAnalogiche.Location = New System.Drawing.Point(5, 35)
         Me.UcZLINKlistAnalogiche.Name = "UcZLINKlistAnalogiche"
-        Me.UcZLINKlistAnalogiche.Size = New System.Drawing.Size(590, 327)
+        Me.UcZLINKlistAnalogiche.Size = New System.Drawing.Size(760, 300)
         Me.UcZLINKlistAnalogiche.TabIndex = 62
         '
         'btnAnaAdd
         '
-        Me.btnAnaAdd.Location = New System.Drawing.Point(625, 35)
+        Me.btnAnaAdd.Location = New System.Drawing.Point(20, 350)
         Me.btnAnaAdd.Name = "btnAnaAdd"
         Me.btnAnaAdd.Size = New System.Drawing.Size(120, 36)
         Me.btnAnaAdd.TabIndex = 63
@@ -1065,7 +1065,7 @@ Partial Class Procedura_guidata
         '
         'btnAnaModifica
         '
-        Me.btnAnaModifica.Location = New System.Drawing.Point(625, 80)
+        Me.btnAnaModifica.Location = New System.Drawing.Point(150, 350)
         Me.btnAnaModifica.Name = "btnAnaModifica"
         Me.btnAnaModifica.Size = New System.Drawing.Size(120, 36)
         Me.btnAnaModifica.TabIndex = 64
@@ -1074,7 +1074,7 @@ Partial Class Procedura_guidata
         '
         'btnAnaDel
         '
-        Me.btnAnaDel.Location = New System.Drawing.Point(625, 125)
+        Me.btnAnaDel.Location = New System.Drawing.Point(280, 350)
         Me.btnAnaDel.Name = "btnAnaDel"
         Me.btnAnaDel.Size = New System.Drawing.Size(120, 36)
         Me.btnAnaDel.TabIndex = 65
@@ -1083,7 +1083,7 @@ Partial Class Procedura_guidata
         '
         'btnAnaSu
         '
-        Me.btnAnaSu.Location = New System.Drawing.Point(625, 170)
+        Me.btnAnaSu.Location = New System.Drawing.Point(410, 350)
         Me.btnAnaSu.Name = "btnAnaSu"
         Me.btnAnaSu.Size = New System.Drawing.Size(120, 36)
         Me.btnAnaSu.TabIndex = 66
@@ -1092,7 +1092,7 @@ Partial Class Procedura_guidata
         '
         'btnAnaGiu
         '
-        Me.btnAnaGiu.Location = New System.Drawing.Point(625, 215)
+        Me.btnAnaGiu.Location = New System.Drawing.Point(540, 350)
         Me.btnAnaGiu.Name = "btnAnaGiu"
         Me.btnAnaGiu.Size = New System.Drawing.Size(120, 36)
         Me.btnAnaGiu.TabIndex = 67
@@ -1368,9 +1368,9 @@ Partial Class Procedura_guidata
         '
         'UcZLINKstatList1
         '
-        Me.UcZLINKstatList1.Location = New System.Drawing.Point(20, 10)
+        Me.UcZLINKstatList1.Location = New System.Drawing.Point(5, 10)
         Me.UcZLINKstatList1.Name = "UcZLINKstatList1"
-        Me.UcZLINKstatList1.Size = New System.Drawing.Size(670, 300)
+        Me.UcZLINKstatList1.Size = New System.Drawing.Size(760, 300)
         Me.UcZLINKstatList1.TabIndex = 99
         '
         'Label105

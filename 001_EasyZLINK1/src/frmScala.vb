@@ -75,6 +75,7 @@ Public Class frmScala
     End Sub
 
     Private Sub set16s(ByRef n As NumericUpDown, ByVal v As Integer, ByVal b As Boolean)
+        n.Minimum = -32768
         If n.Value > 32767 Then
             n.Value = -(65536 - n.Value)
         End If

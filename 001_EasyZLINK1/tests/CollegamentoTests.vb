@@ -15,7 +15,8 @@ Public Class CollegamentoTests
             Assert.True(Ui.Attendi(Function() u.Pagina Is u.F.TabPage6, 60000))
             Assert.Equal(R.ConnessoaZ, u.Messaggi.Single())
             Assert.StartsWith(R.StConnesso, u.F.txtStato.Text)
-            Assert.Equal(100, u.F.pBarRicercaAut.Value * u.F.cmbModbusCom.Items.Count \ (u.F.cmbModbusCom.SelectedIndex + 1))
+            ' One probe a port: the bar stands at the share of the ports tried.
+            Assert.Equal(CInt((u.F.cmbModbusCom.SelectedIndex + 1) * 100 / u.F.cmbModbusCom.Items.Count), u.F.pBarRicercaAut.Value)
             If u.F.cmbModbusCom.SelectedItem = DeviceFixture.Port Then Assert.Equal("105", u.F.txtFWVersion.Text)
             Assert.True(u.F.btnAvanti.Enabled)
         End Using
@@ -74,13 +75,13 @@ Public Class CollegamentoTests
         Using u As New Ui()
             u.Collega()
             u.F.btnAvanti.PerformClick()
-            Assert.Same(u.F.TabPage7, u.Pagina)
+            Assert.True(u.Pagina Is u.F.TabPage7, String.Join(" | ", u.Messaggi))
             ' The links come from the unit's configuration (two digital, one analog).
             u.F.btnStartConfigurazione.PerformClick()
             u.F.btnAvanti.PerformClick()
             u.F.btnModCfg.PerformClick()
             u.F.btnLoadStrum.PerformClick()
-            Assert.Same(u.F.TabPage29, u.Pagina)
+            Assert.True(u.Pagina Is u.F.TabPage29, String.Join(" | ", u.Messaggi))
             For i = 1 To 4
                 u.F.btnIndietro.PerformClick()
             Next

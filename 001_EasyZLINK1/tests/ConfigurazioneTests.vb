@@ -72,13 +72,17 @@ Public Class ConfigurazioneTests
         u.F.btnAnaAdd.PerformClick()
     End Sub
 
-    ''' <summary>Sets a value other than the default in every control of the configuration.</summary>
+    ''' <summary>
+    ''' Sets a value other than the default in every control of the configuration, page by page,
+    ''' and ends on the final page.
+    ''' </summary>
     Private Shared Sub Imposta(ByVal u As Ui)
         u.F.ComboBoxBaudFisico.SelectedIndex = 5
         u.F.ComboBoxParityFisico.SelectedIndex = 2
         u.F.NumericUpDownBitStopFisico.Value = 2
         u.F.cmbFunzionamento.SelectedIndex = 1
         u.F.ComboBoxTipoMSSL.SelectedIndex = 1
+        u.F.btnAvanti.PerformClick()
         u.F.NumericUpDownQuarantena.Value = 30
         u.F.NumericUpDownTimeoutDiscovery.Value = 2000
         u.F.NumericUpDownRetryRadio.Value = 4
@@ -90,9 +94,12 @@ Public Class ConfigurazioneTests
         u.F.numRemIOdelay.Value = 250
         u.F.numRemIOntent.Value = 7
         u.F.numRemIOtmo.Value = 3000
+        u.F.btnAvanti.PerformClick()
         AggiungiDigitale(u, "IN-A", "OUT-A")
         AggiungiDigitale(u, "IN-B", "OUT-B")
+        u.F.btnAvanti.PerformClick()
         AggiungiAnalogica(u, "AI-A", "AO-A")
+        u.F.btnAvanti.PerformClick()
     End Sub
 
     Private Shared Function Salva(ByVal u As Ui) As String
@@ -155,6 +162,9 @@ Public Class ConfigurazioneTests
     Public Sub Collegamenti_digitali()
         Using u As New Ui()
             NuovaOffline(u)
+            u.F.btnAvanti.PerformClick()
+            u.F.btnAvanti.PerformClick()
+            Assert.Same(u.F.TabPage4, u.Pagina)
             AggiungiDigitale(u, "IN-A", "OUT-A")
             AggiungiDigitale(u, "IN-B", "OUT-B")
             Dim r = Righe(u.F.UcZLINKlistDigitali)
@@ -207,6 +217,10 @@ Public Class ConfigurazioneTests
     Public Sub Collegamenti_analogici()
         Using u As New Ui()
             NuovaOffline(u)
+            For i = 1 To 3
+                u.F.btnAvanti.PerformClick()
+            Next
+            Assert.Same(u.F.TabPage5, u.Pagina)
             AggiungiAnalogica(u, "AI-A", "AO-A")
             AggiungiAnalogica(u, "AI-B", "AO-B")
             Dim r = Righe(u.F.UcZLINKlistAnalogiche)
@@ -245,9 +259,6 @@ Public Class ConfigurazioneTests
         Using u As New Ui()
             NuovaOffline(u)
             Imposta(u)
-            For i = 1 To 4
-                u.F.btnAvanti.PerformClick()
-            Next
             Assert.Same(u.F.TabPage26, u.Pagina)
             Dim primo As String = Salva(u)
             Assert.Contains("FaultMode=1", primo)
@@ -269,7 +280,20 @@ Public Class ConfigurazioneTests
 
             u.F.btnChangeCfg.PerformClick()
             Assert.Same(u.F.TabPage2, u.Pagina)
+            For i = 1 To 4
+                u.F.btnAvanti.PerformClick()
+            Next
             Assert.Equal(primo, Salva(u))
+
+            ' Offline, sending first looks for the unit and, as the program is, goes back to the
+            ' connection choice.
+            u.F.ButtonTornaMenuCfg.PerformClick()
+            u.F.btnModCfg.PerformClick()
+            u.Poi(Sub(d) Ui.File(d, p))
+            u.F.btnLoadFile.PerformClick()
+            u.F.btnSendStrum.PerformClick()
+            Assert.Same(u.F.TabPage30, u.Pagina)
+            Assert.Equal(R.StNonConnesso, u.F.txtStato.Text)
         End Using
     End Sub
 
@@ -284,9 +308,6 @@ Public Class ConfigurazioneTests
             u.F.btnNuovaCfg.PerformClick()
             Imposta(u)
             Dim primo As String = Salva(u)
-            For i = 1 To 4
-                u.F.btnAvanti.PerformClick()
-            Next
             u.F.Btn_InviaCfg.PerformClick()
             Assert.Equal(R.SendOk, u.Messaggi.Last())
 
@@ -308,10 +329,13 @@ Public Class ConfigurazioneTests
             u.F.btnLoadStrum.PerformClick()
             Assert.Same(u.F.TabPage29, u.Pagina)
             Assert.Equal(R.ReadOk, u.Messaggi.Last())
-            Assert.Equal(primo, Salva(u))
-
             u.F.btnSendStrum.PerformClick()
             Assert.Equal(R.SendOk, u.Messaggi.Last())
+            u.F.btnChangeCfg.PerformClick()
+            For i = 1 To 4
+                u.F.btnAvanti.PerformClick()
+            Next
+            Assert.Equal(primo, Salva(u))
         End Using
     End Sub
 End Class

@@ -40,7 +40,15 @@ Public Class DeviceFixture
 
     ''' <summary>Starts the device again from the register file (a fresh table).</summary>
     Public Shared Sub Restart()
-        Device("start " & Path.Combine(Repo(), "stubs", "device", "zlink1.regs"))
+        ' A pair stopped just before may still be removing its link while the new one makes it:
+        ' stop, wait, start, and start again until the port stays there.
+        For i = 1 To 5
+            Device("stop")
+            Threading.Thread.Sleep(500)
+            Device("start " & Path.Combine(Repo(), "stubs", "device", "zlink1.regs"))
+            Threading.Thread.Sleep(300)
+            If File.Exists(Port) Then Exit For
+        Next
     End Sub
 
     ''' <summary>The device's registers as last dumped (empty before any write).</summary>

@@ -23,13 +23,28 @@ Public Class MenuTests
                 Controlli.clsINI.INI_SCRIVI(ini, "GENERAL", "LANGUAGE", If(prima = "", "en", prima))
             End Try
 
-            ' The feed shipped beside the program names this version: up to date.
-            u.F.ControllaAggiornamentoToolStripMenuItem.PerformClick()
-            Assert.Equal(R.versioneAggiornata, u.Messaggi.Last())
+            ' The stand-in feed named by the ini names this version: up to date.
+            Dim feed As String = Controlli.clsINI.INI_LEGGI(ini, "GENERAL", "UPDATE", "")
+            Try
+                Controlli.clsINI.INI_SCRIVI(ini, "GENERAL", "UPDATE", Path.Combine(DeviceFixture.Repo(), "stubs", "update", "zlink1-update.xml"))
+                Controlli.clsINI.INI_SCRIVI(ini, "GENERAL", "UPDATE-NAME", "update")
+                u.F.ControllaAggiornamentoToolStripMenuItem.PerformClick()
+                Assert.Equal(R.versioneAggiornata, u.Messaggi.Last())
+            Finally
+                Controlli.clsINI.INI_SCRIVI(ini, "GENERAL", "UPDATE", feed)
+            End Try
 
-            Assert.True(File.Exists(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, R.HelpFile)))
+            ' Mono opens the help page with the program named by MONO_HELP_VIEWER: here a script
+            ' that writes down what it was given.
+            Dim visto As String = Path.Combine(Path.GetTempPath(), "zlink1-help.txt")
+            Dim viewer As String = Path.Combine(Path.GetTempPath(), "zlink1-help.sh")
+            File.Delete(visto)
+            File.WriteAllText(viewer, "#!/bin/sh" & vbLf & "echo ""$@"" > " & visto & vbLf)
+            Process.Start("chmod", "+x " & viewer).WaitForExit()
+            Environment.SetEnvironmentVariable("MONO_HELP_VIEWER", viewer)
             u.F.HelpToolStripMenuItem.PerformClick()
-            Assert.True(u.F.Visible)
+            Assert.True(Ui.Attendi(Function() File.Exists(visto) AndAlso File.ReadAllText(visto).Contains(R.HelpFile)))
+            Assert.True(File.Exists(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, R.HelpFile)))
         End Using
     End Sub
 End Class

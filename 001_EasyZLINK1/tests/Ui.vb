@@ -15,6 +15,8 @@ Public Class Ui
     ''' <summary>Answer to confirmation messages (type 2).</summary>
     Public Conferma As Boolean = True
     Public ReadOnly F As Procedura_guidata
+    ''' <summary>The first failure inside a dialog handler; the dialog is cancelled and Dispose rethrows it.</summary>
+    Public Errore As Exception
 
     Public Sub New()
         F = New Procedura_guidata()
@@ -35,11 +37,21 @@ Public Class Ui
             Dim m = TryCast(d, frmVisualizzaMessaggio)
             If m IsNot Nothing Then
                 Messaggi.Add(m.lblMessaggio.Text)
-                If Conferma Or Not m.btnAnnulla.Visible Then m.btnOK.PerformClick() Else m.btnAnnulla.PerformClick()
+                Dim b As Button = If(Conferma Or Not m.btnAnnulla.Visible, m.btnOK, m.btnAnnulla)
+                d.BeginInvoke(New Action(AddressOf b.PerformClick))
             ElseIf gestori.Count > 0 Then
-                gestori.Dequeue()(d)
+                ' Run after this tick returns, so that a dialog the handler opens is answered too.
+                Dim g As Action(Of Form) = gestori.Dequeue()
+                d.BeginInvoke(New Action(Sub()
+                                             Try
+                                                 g(d)
+                                             Catch ex As Exception
+                                                 If Errore Is Nothing Then Errore = ex
+                                                 d.DialogResult = DialogResult.Cancel
+                                             End Try
+                                         End Sub))
             Else
-                d.DialogResult = DialogResult.OK
+                d.BeginInvoke(New Action(Sub() d.DialogResult = DialogResult.OK))
             End If
             Exit For
         Next
@@ -82,7 +94,7 @@ Public Class Ui
 
     ''' <summary>Answers a Mono file dialog: types the path in its name box and presses its button.</summary>
     Public Shared Sub File(ByVal d As Form, ByVal percorso As String)
-        Dim nome = Tutti(d).OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown)
+        Dim nome = Tutti(d).OfType(Of ComboBox)().Where(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).OrderByDescending(Function(c) c.Top).First()
         nome.Text = percorso
         Dim b = Tutti(d).OfType(Of Button)().First(Function(x) x.Text.Replace("&", "") = "Open" Or x.Text.Replace("&", "") = "Save")
         b.PerformClick()
@@ -101,5 +113,6 @@ Public Class Ui
         t.Stop()
         F.Dispose()
         Pompa(100)
+        If Errore IsNot Nothing Then Throw New Exception("dialog handler failed", Errore)
     End Sub
 End Class
