@@ -1,5 +1,3 @@
-Imports System.IO
-
 ''' <summary>
 ''' Immagine Intel HEX della flash di 64 KB del dispositivo, vista come 128 pagine da 512 byte.
 ''' Tiene per ogni byte se il file lo specifica; i byte non specificati valgono 0xFF (flash

@@ -1,6 +1,3 @@
-Imports System.IO
-Imports System.Xml
-
 Partial Public Class Procedura_guidata
     Inherits System.Windows.Forms.Form
 

@@ -1,5 +1,3 @@
-Imports EasyZLINK1
-
 ''' <summary>Start, wizard navigation, closing and the menus (issue 5, jobs 1 and 6).</summary>
 <Collection("device")>
 Public Class AvvioTests

@@ -1,6 +1,3 @@
-Imports EasyZLINK1
-Imports R = EasyZLINK1.My.Resources.Resources
-
 ''' <summary>Search, manual port, offline, test page and firmware page (issue 5, jobs 2 to 5).</summary>
 <Collection("device")>
 Public Class CollegamentoTests

@@ -1,6 +1,3 @@
-Imports EasyZLINK1
-Imports R = EasyZLINK1.My.Resources.Resources
-
 ''' <summary>Configuration pages, link editing, file and device (issue 6).</summary>
 <Collection("device")>
 Public Class ConfigurazioneTests

@@ -1,5 +1,3 @@
-Imports EasyZLINK1
-
 ''' <summary>The Intel HEX image the firmware page and the bootloader client rest on.</summary>
 Public Class HexImageTests
 

@@ -1,6 +1,3 @@
-Imports EasyZLINK1
-Imports R = EasyZLINK1.My.Resources.Resources
-
 ''' <summary>Language, help and update check menus (issue 5, job 6).</summary>
 <Collection("device")>
 Public Class MenuTests

@@ -1,5 +1,3 @@
-Imports EasyZLINK1
-
 ''' <summary>
 ''' Drives the wizard as a user would: pumps the message loop, answers the modal dialogs the
 ''' program opens (messages are recorded and accepted; other dialogs get the next handler).
