@@ -16,14 +16,18 @@ shim() {
 }
 stop() {
     for f in $dev.slave.pid $dev.socat.pid; do
-        [ -f $f ] && kill "$(cat $f)" 2>/dev/null || true
+        [ -f $f ] || continue
+        pid=$(cat $f); kill "$pid" 2>/dev/null || true
+        # wait until it has gone: a dying socat removes its links, also those of a new one
+        for i in $(seq 50); do grep -qs '^State:.[^Z]' /proc/$pid/status || break; sleep 0.1; done
         rm -f $f
     done
 }
 start() {
     stop
     shim
-    rm -f $dev.regs
+    rm -f $dev.regs $dev
+    [ -L "$port" ] && rm -f "$port" || true
     socat pty,raw,echo=0,link="$port" pty,raw,echo=0,link=$dev & echo $! > $dev.socat.pid
     for i in $(seq 50); do [ -e $dev ] && [ -e "$port" ] && break; sleep 0.1; done
     python3 "$here/slave.py" $dev "$1" --address "${2:-1}" --dump $dev.regs & echo $! > $dev.slave.pid
