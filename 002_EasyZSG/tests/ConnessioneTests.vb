@@ -25,8 +25,11 @@ Public Class ConnessioneTests
         End Using
     End Sub
 
-    <Fact>
-    Public Sub ConnessioneManuale_collega_con_porta_e_indirizzo_scelti()
+    ''' <summary>Parity 0 None, 2 Even: the port opens again with the parity chosen.</summary>
+    <Theory>
+    <InlineData(0)>
+    <InlineData(2)>
+    Public Sub ConnessioneManuale_collega_con_porta_e_indirizzo_scelti(parita As Integer)
         Using r As New Risponditore()
             Dim f = Apri()
             Try
@@ -36,6 +39,7 @@ Public Class ConnessioneTests
                 Assert.True(f.Timer2.Enabled)
                 Assert.Contains(Dispositivo.Porta, f.cmbModbusCom.Items.Cast(Of String))
                 f.cmbModbusCom.SelectedItem = Dispositivo.Porta
+                f.cmbModbusParity.SelectedIndex = parita
                 f.numModbusAddr.Value = 1
                 f.btnAvanti.PerformClick()
                 Assert.Same(f.TabPage27, Pagina(f))
