@@ -482,10 +482,10 @@ Partial Public Class Procedura_guidata
 
             pBarReading.Value = 5
             ReDim data(6)
-            ' The ten registers from 200 hold the read-failure counter, the write-failure counter
-            ' and eight status words. Each status word has 2 bits per signal, which gives 64
-            ' signal slots.
-            data = mRtu.Read_Holding_Registers(200, 10)
+            ' The registers from 200 hold the read-failure counter, the write-failure counter
+            ' and the status words (at least eight, more when the analog slots need them). Each
+            ' status word has 2 bits per signal, 8 signals a word.
+            data = mRtu.Read_Holding_Registers(200, Math.Max(10, 3 + (19 + numAnalogiche) \ 8))
 
             ' An empty array means the unit did not answer within the retries. It is reported like
             ' an exception.
@@ -745,6 +745,7 @@ Partial Public Class Procedura_guidata
                         ' The new object is built from the three dialogs, and the list row at the
                         ' same index is updated so the two stay aligned.
                         Dim d As New clsDigitale(frmDigi, frmDigo, frmLogi)
+                        d.tipo = digitali(i).tipo
                         digitali(i) = d
                         UcZLINKlistDigitali.modifica(i, d.srgNome, d.dstNome)
                     End If

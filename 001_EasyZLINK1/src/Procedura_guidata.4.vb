@@ -224,6 +224,7 @@ Partial Public Class Procedura_guidata
         Timer5.Stop()
         ButtonHome.Enabled = True
         btnIndietro.Enabled = True
+        btnAvanti.Enabled = True
         btnSelectFWUpdate.Enabled = True
         btnSendUpdateFw.Enabled = True
     End Sub

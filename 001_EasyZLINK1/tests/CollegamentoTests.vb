@@ -130,6 +130,7 @@ Public Class CollegamentoTests
             Assert.Equal(&HA55A, DeviceFixture.Registri()(&H103))
             Assert.Equal({R.ConnessoaZ, R.UpdateWarn, R.Errore}, u.Messaggi)
             Assert.True(u.F.ButtonHome.Enabled)
+            Assert.True(u.F.btnAvanti.Enabled)
             Assert.True(u.F.btnSendUpdateFw.Enabled)
             Assert.False(u.F.Timer6.Enabled)
         End Using

@@ -99,6 +99,16 @@ Public Class ConfigurazioneTests
         u.F.btnAvanti.PerformClick()
     End Sub
 
+    ''' <summary>Connected, configuration start, new configuration, every value set: the final page.</summary>
+    Private Shared Sub NuovaCollegata(ByVal u As Ui)
+        u.Collega()
+        u.F.btnAvanti.PerformClick()
+        u.F.btnStartConfigurazione.PerformClick()
+        u.F.btnAvanti.PerformClick()
+        u.F.btnNuovaCfg.PerformClick()
+        Imposta(u)
+    End Sub
+
     Private Shared Function Salva(ByVal u As Ui) As String
         Dim p As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".cfg")
         u.Poi(Sub(d) Ui.File(d, p))
@@ -298,12 +308,7 @@ Public Class ConfigurazioneTests
     Public Sub Configurazione_inviata_e_riletta_dalla_unita()
         DeviceFixture.Restart()
         Using u As New Ui()
-            u.Collega()
-            u.F.btnAvanti.PerformClick()
-            u.F.btnStartConfigurazione.PerformClick()
-            u.F.btnAvanti.PerformClick()
-            u.F.btnNuovaCfg.PerformClick()
-            Imposta(u)
+            NuovaCollegata(u)
             Dim primo As String = Salva(u)
             u.F.Btn_InviaCfg.PerformClick()
             Assert.Equal(R.SendOk, u.Messaggi.Last())
@@ -333,6 +338,66 @@ Public Class ConfigurazioneTests
                 u.F.btnAvanti.PerformClick()
             Next
             Assert.Equal(primo, Salva(u))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Modifica_di_un_collegamento_digitale_tiene_il_tipo()
+        Using u As New Ui()
+            NuovaOffline(u)
+            Imposta(u)
+            Dim p As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".cfg")
+            Dim testo As String = Salva(u)
+            Dim i As Integer = testo.IndexOf("Tipo=0", testo.IndexOf("[DIGITALE1]"))
+            testo = testo.Remove(i, 6).Insert(i, "Tipo=1")
+            File.WriteAllText(p, testo)
+            u.F.ButtonTornaMenuCfg.PerformClick()
+            u.F.btnModCfg.PerformClick()
+            u.Poi(Sub(d) Ui.File(d, p))
+            u.F.btnLoadFile.PerformClick()
+            u.F.btnChangeCfg.PerformClick()
+            u.F.btnAvanti.PerformClick()
+            u.F.btnAvanti.PerformClick()
+
+            ' Modify with OK and no change in the three dialogs: the file saved is the one loaded.
+            Righe(u.F.UcZLINKlistDigitali)(0).selezionata(True)
+            For k = 1 To 3
+                u.Poi(Sub(d) d.DialogResult = DialogResult.OK)
+            Next
+            u.F.btnDigModifica.PerformClick()
+            u.F.btnAvanti.PerformClick()
+            u.F.btnAvanti.PerformClick()
+            Assert.Equal(testo, Salva(u))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Pagina_test_con_46_collegamenti_analogici()
+        DeviceFixture.Restart()
+        Using u As New Ui()
+            NuovaCollegata(u)
+            ' The one analog link of Imposta, 46 times.
+            Dim testo As String = Salva(u)
+            Dim i As Integer = testo.IndexOf("[ANALOGICA1]")
+            Dim sezione As String = testo.Substring(i)
+            For k = 2 To 46
+                testo &= sezione.Replace("[ANALOGICA1]", "[ANALOGICA" & k & "]")
+            Next
+            Dim p As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".cfg")
+            File.WriteAllText(p, testo.Replace("NumAnalogiche=1", "NumAnalogiche=46"))
+            u.F.ButtonTornaMenuCfg.PerformClick()
+            u.F.btnModCfg.PerformClick()
+            u.Poi(Sub(d) Ui.File(d, p))
+            u.F.btnLoadFile.PerformClick()
+            For k = 1 To 4
+                u.F.btnIndietro.PerformClick()
+            Next
+
+            u.F.btnStartTest.PerformClick()
+            Assert.Equal(48, u.F.UcZLINKstatList1.Controls.OfType(Of ucZLINKstatItem)().Count())
+            Assert.True(Ui.Attendi(Function() u.F.pBarReading.Value = 100 Or u.Messaggi.Contains(R.ReadErr)))
+            Assert.DoesNotContain(R.ReadErr, u.Messaggi)
+            u.F.btnIndietro.PerformClick()
         End Using
     End Sub
 End Class
