@@ -146,7 +146,6 @@ Partial Public Class Procedura_guidata
         btnAvanti.Enabled = (s <> 6)
         ' il controllo delle porte TCP è attivo solo mentre si vede la pagina TCP
         enablePortCheck = (s = 4)
-        If s = 3 Then initMac()
         nuovaTab()
     End Sub
 

@@ -72,6 +72,7 @@ Partial Public Class Procedura_guidata
     End Sub
 
     Private Sub btnNuovaCfg_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNuovaCfg.Click
+        initMac()
         loadCfgDefFromFile()
         apriPaginaCfg(paginePerTipo()(0))
     End Sub

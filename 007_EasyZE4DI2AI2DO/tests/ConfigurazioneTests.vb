@@ -127,7 +127,7 @@ Public Class ConfigurazioneTests
         f.btnRicercaAut.PerformClick()
         Assert.True(Dispositivo.Attendi(Function() f.stato = 15, 60000))
         NuovaFinoAlRiepilogo()
-        Imposta(2)
+        Imposta(3)
         Dim attesi = Valori()
         f.Btn_InviaCfg.PerformClick()
         Assert.Equal(Global.Easy_ZE_4DI2AI2DO.My.Resources.SendOk, dlg.Messaggi.Last())
@@ -148,6 +148,18 @@ Public Class ConfigurazioneTests
         f.numDig4filter.Value = 4321
         f.btnSendStrum.PerformClick()
         Assert.Equal(4321, Dispositivo.Reg(100 + 21 + 16 + 17 + 10 + 13 + 4))
+
+        ' le pagine riaperte tengono i valori letti (MAC attivo, MAC6, password) e li rimandano uguali
+        attesi = Valori()
+        Dim registri = Enumerable.Range(100, 86).Select(AddressOf Dispositivo.Reg).ToArray()
+        Assert.Equal(1, registri(14))
+        f.btnChangeCfg.PerformClick()
+        While f.btnAvanti.Enabled
+            f.btnAvanti.PerformClick()
+        End While
+        Assert.Equal(attesi, Valori())
+        f.Btn_InviaCfg.PerformClick()
+        Assert.Equal(registri, Enumerable.Range(100, 86).Select(AddressOf Dispositivo.Reg).ToArray())
     End Sub
 
     <Fact>
