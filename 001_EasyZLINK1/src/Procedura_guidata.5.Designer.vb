@@ -203,12 +203,12 @@ Partial Class Procedura_guidata
         'EsciToolStripMenuItem
         '
         Me.EsciToolStripMenuItem.Name = "EsciToolStripMenuItem"
-        Me.EsciToolStripMenuItem.Text = "Esci"
+        Me.EsciToolStripMenuItem.Text = "Exit"
         '
         'LinguaToolStripMenuItem
         '
         Me.LinguaToolStripMenuItem.Name = "LinguaToolStripMenuItem"
-        Me.LinguaToolStripMenuItem.Text = "Lingua"
+        Me.LinguaToolStripMenuItem.Text = "Language"
         '
         'InformazioniToolStripMenuItem
         '
@@ -224,7 +224,7 @@ Partial Class Procedura_guidata
         'ControllaAggiornamentoToolStripMenuItem
         '
         Me.ControllaAggiornamentoToolStripMenuItem.Name = "ControllaAggiornamentoToolStripMenuItem"
-        Me.ControllaAggiornamentoToolStripMenuItem.Text = "Controlla aggiornamento"
+        Me.ControllaAggiornamentoToolStripMenuItem.Text = "Check for updates"
         '
         'Tab
         '
@@ -511,7 +511,7 @@ Partial Class Procedura_guidata
         Me.Label124.Name = "Label124"
         Me.Label124.Size = New System.Drawing.Size(680, 60)
         Me.Label124.TabIndex = 0
-        Me.Label124.Text = "Procedura guidata per il modulo radio: ricerca, test, aggiornamento firmware e configurazione dei collegamenti."
+        Me.Label124.Text = "Wizard for the radio link module: search, test, firmware update and configuration of the links."
         '
         'Label_version
         '
@@ -527,7 +527,7 @@ Partial Class Procedura_guidata
         Me.Label103.Name = "Label103"
         Me.Label103.Size = New System.Drawing.Size(600, 20)
         Me.Label103.TabIndex = 2
-        Me.Label103.Text = "Scegliere come collegarsi all'unità."
+        Me.Label103.Text = "Choose how to connect to the unit."
         '
         'btnRicercaAut
         '
@@ -535,7 +535,7 @@ Partial Class Procedura_guidata
         Me.btnRicercaAut.Name = "btnRicercaAut"
         Me.btnRicercaAut.Size = New System.Drawing.Size(220, 40)
         Me.btnRicercaAut.TabIndex = 3
-        Me.btnRicercaAut.Text = "Ricerca automatica"
+        Me.btnRicercaAut.Text = "Automatic search"
         Me.btnRicercaAut.UseVisualStyleBackColor = True
         '
         'btnRicercaMan
@@ -544,7 +544,7 @@ Partial Class Procedura_guidata
         Me.btnRicercaMan.Name = "btnRicercaMan"
         Me.btnRicercaMan.Size = New System.Drawing.Size(220, 40)
         Me.btnRicercaMan.TabIndex = 4
-        Me.btnRicercaMan.Text = "Scelta manuale della porta"
+        Me.btnRicercaMan.Text = "Manual choice of the port"
         Me.btnRicercaMan.UseVisualStyleBackColor = True
         '
         'btnOffline
@@ -553,7 +553,7 @@ Partial Class Procedura_guidata
         Me.btnOffline.Name = "btnOffline"
         Me.btnOffline.Size = New System.Drawing.Size(220, 40)
         Me.btnOffline.TabIndex = 5
-        Me.btnOffline.Text = "Lavora senza unità (offline)"
+        Me.btnOffline.Text = "Work without a unit (offline)"
         Me.btnOffline.UseVisualStyleBackColor = True
         '
         'Label106
@@ -562,7 +562,7 @@ Partial Class Procedura_guidata
         Me.Label106.Name = "Label106"
         Me.Label106.Size = New System.Drawing.Size(600, 20)
         Me.Label106.TabIndex = 6
-        Me.Label106.Text = "Ricerca dell'unità sulle porte seriali..."
+        Me.Label106.Text = "Searching for the unit on the serial ports..."
         '
         'pBarRicercaAut
         '
@@ -577,7 +577,7 @@ Partial Class Procedura_guidata
         Me.btnStopRicAut.Name = "btnStopRicAut"
         Me.btnStopRicAut.Size = New System.Drawing.Size(160, 36)
         Me.btnStopRicAut.TabIndex = 8
-        Me.btnStopRicAut.Text = "Ferma la ricerca"
+        Me.btnStopRicAut.Text = "Stop the search"
         Me.btnStopRicAut.UseVisualStyleBackColor = True
         '
         'Label6
@@ -586,7 +586,7 @@ Partial Class Procedura_guidata
         Me.Label6.Name = "Label6"
         Me.Label6.Size = New System.Drawing.Size(600, 20)
         Me.Label6.TabIndex = 9
-        Me.Label6.Text = "Configurazione"
+        Me.Label6.Text = "Configuration"
         '
         'btnNuovaCfg
         '
@@ -594,7 +594,7 @@ Partial Class Procedura_guidata
         Me.btnNuovaCfg.Name = "btnNuovaCfg"
         Me.btnNuovaCfg.Size = New System.Drawing.Size(240, 40)
         Me.btnNuovaCfg.TabIndex = 10
-        Me.btnNuovaCfg.Text = "Nuova configurazione"
+        Me.btnNuovaCfg.Text = "New configuration"
         Me.btnNuovaCfg.UseVisualStyleBackColor = True
         '
         'btnModCfg
@@ -603,7 +603,7 @@ Partial Class Procedura_guidata
         Me.btnModCfg.Name = "btnModCfg"
         Me.btnModCfg.Size = New System.Drawing.Size(240, 40)
         Me.btnModCfg.TabIndex = 11
-        Me.btnModCfg.Text = "Modifica una configurazione"
+        Me.btnModCfg.Text = "Modify a configuration"
         Me.btnModCfg.UseVisualStyleBackColor = True
         '
         'Label34
@@ -612,7 +612,7 @@ Partial Class Procedura_guidata
         Me.Label34.Name = "Label34"
         Me.Label34.Size = New System.Drawing.Size(600, 20)
         Me.Label34.TabIndex = 12
-        Me.Label34.Text = "Caricare la configurazione da un file o dall'unità."
+        Me.Label34.Text = "Load the configuration from a file or from the unit."
         '
         'btnLoadFile
         '
@@ -620,7 +620,7 @@ Partial Class Procedura_guidata
         Me.btnLoadFile.Name = "btnLoadFile"
         Me.btnLoadFile.Size = New System.Drawing.Size(240, 40)
         Me.btnLoadFile.TabIndex = 13
-        Me.btnLoadFile.Text = "Carica da file"
+        Me.btnLoadFile.Text = "Load from file"
         Me.btnLoadFile.UseVisualStyleBackColor = True
         '
         'btnLoadStrum
@@ -629,7 +629,7 @@ Partial Class Procedura_guidata
         Me.btnLoadStrum.Name = "btnLoadStrum"
         Me.btnLoadStrum.Size = New System.Drawing.Size(240, 40)
         Me.btnLoadStrum.TabIndex = 14
-        Me.btnLoadStrum.Text = "Leggi dall'unità"
+        Me.btnLoadStrum.Text = "Read from the unit"
         Me.btnLoadStrum.UseVisualStyleBackColor = True
         '
         'pBar2
@@ -646,7 +646,7 @@ Partial Class Procedura_guidata
         Me.Label79.Name = "Label79"
         Me.Label79.Size = New System.Drawing.Size(180, 20)
         Me.Label79.TabIndex = 16
-        Me.Label79.Text = "Modo di funzionamento"
+        Me.Label79.Text = "Operating mode"
         '
         'cmbFunzionamento
         '
@@ -697,7 +697,7 @@ Partial Class Procedura_guidata
         Me.Label12.Name = "Label12"
         Me.Label12.Size = New System.Drawing.Size(180, 20)
         Me.Label12.TabIndex = 22
-        Me.Label12.Text = "Baud porta di campo"
+        Me.Label12.Text = "Field port baud"
         '
         'ComboBoxBaudFisico
         '
@@ -715,13 +715,13 @@ Partial Class Procedura_guidata
         Me.Label9.Name = "Label9"
         Me.Label9.Size = New System.Drawing.Size(180, 20)
         Me.Label9.TabIndex = 24
-        Me.Label9.Text = "Parità"
+        Me.Label9.Text = "Parity"
         '
         'ComboBoxParityFisico
         '
         Me.ComboBoxParityFisico.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.ComboBoxParityFisico.FormattingEnabled = True
-        Me.ComboBoxParityFisico.Items.AddRange(New Object() {"Nessuna", "Pari", "Dispari"})
+        Me.ComboBoxParityFisico.Items.AddRange(New Object() {"None", "Even", "Odd"})
         Me.ComboBoxParityFisico.Location = New System.Drawing.Point(210, 138)
         Me.ComboBoxParityFisico.Name = "ComboBoxParityFisico"
         Me.ComboBoxParityFisico.Size = New System.Drawing.Size(160, 21)
@@ -733,7 +733,7 @@ Partial Class Procedura_guidata
         Me.Label8.Name = "Label8"
         Me.Label8.Size = New System.Drawing.Size(180, 20)
         Me.Label8.TabIndex = 26
-        Me.Label8.Text = "Bit di stop"
+        Me.Label8.Text = "Stop bits"
         '
         'NumericUpDownBitStopFisico
         '
@@ -751,7 +751,7 @@ Partial Class Procedura_guidata
         Me.Label134.Name = "Label134"
         Me.Label134.Size = New System.Drawing.Size(180, 20)
         Me.Label134.TabIndex = 28
-        Me.Label134.Text = "Quarantena (s)"
+        Me.Label134.Text = "Quarantine (s)"
         '
         'NumericUpDownQuarantena
         '
@@ -769,7 +769,7 @@ Partial Class Procedura_guidata
         Me.Label137.Name = "Label137"
         Me.Label137.Size = New System.Drawing.Size(180, 20)
         Me.Label137.TabIndex = 30
-        Me.Label137.Text = "Timeout discovery (ms)"
+        Me.Label137.Text = "Discovery timeout (ms)"
         '
         'NumericUpDownTimeoutDiscovery
         '
@@ -787,7 +787,7 @@ Partial Class Procedura_guidata
         Me.Label53.Name = "Label53"
         Me.Label53.Size = New System.Drawing.Size(180, 20)
         Me.Label53.TabIndex = 32
-        Me.Label53.Text = "Tentativi radio"
+        Me.Label53.Text = "Radio retries"
         '
         'NumericUpDownRetryRadio
         '
@@ -805,7 +805,7 @@ Partial Class Procedura_guidata
         Me.Label56.Name = "Label56"
         Me.Label56.Size = New System.Drawing.Size(180, 20)
         Me.Label56.TabIndex = 34
-        Me.Label56.Text = "Tentativi percorso"
+        Me.Label56.Text = "Route retries"
         '
         'NumericUpDownRetryPercorso
         '
@@ -823,7 +823,7 @@ Partial Class Procedura_guidata
         Me.Label2.Name = "Label2"
         Me.Label2.Size = New System.Drawing.Size(180, 20)
         Me.Label2.TabIndex = 36
-        Me.Label2.Text = "Chiave di rete"
+        Me.Label2.Text = "Network key"
         '
         'NumericUpDownChiaveRete
         '
@@ -841,13 +841,13 @@ Partial Class Procedura_guidata
         Me.Label153.Name = "Label153"
         Me.Label153.Size = New System.Drawing.Size(180, 20)
         Me.Label153.TabIndex = 38
-        Me.Label153.Text = "Cifratura radio"
+        Me.Label153.Text = "Radio encryption"
         '
         'ComboBoxCifraturaRadio
         '
         Me.ComboBoxCifraturaRadio.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.ComboBoxCifraturaRadio.FormattingEnabled = True
-        Me.ComboBoxCifraturaRadio.Items.AddRange(New Object() {"Disabilitata", "Abilitata"})
+        Me.ComboBoxCifraturaRadio.Items.AddRange(New Object() {"Disabled", "Enabled"})
         Me.ComboBoxCifraturaRadio.Location = New System.Drawing.Point(210, 168)
         Me.ComboBoxCifraturaRadio.Name = "ComboBoxCifraturaRadio"
         Me.ComboBoxCifraturaRadio.Size = New System.Drawing.Size(100, 21)
@@ -859,7 +859,7 @@ Partial Class Procedura_guidata
         Me.Label63.Name = "Label63"
         Me.Label63.Size = New System.Drawing.Size(180, 20)
         Me.Label63.TabIndex = 40
-        Me.Label63.Text = "Timeout radio (ms)"
+        Me.Label63.Text = "Radio timeout (ms)"
         '
         'TrackBarTimeoutRadio
         '
@@ -886,7 +886,7 @@ Partial Class Procedura_guidata
         Me.Label1.Name = "Label1"
         Me.Label1.Size = New System.Drawing.Size(180, 20)
         Me.Label1.TabIndex = 43
-        Me.Label1.Text = "Timeout bus (ms)"
+        Me.Label1.Text = "Bus timeout (ms)"
         '
         'TrackBarTimeoutBus
         '
@@ -913,7 +913,7 @@ Partial Class Procedura_guidata
         Me.ButtonLoadPuntoPunto.Name = "ButtonLoadPuntoPunto"
         Me.ButtonLoadPuntoPunto.Size = New System.Drawing.Size(170, 30)
         Me.ButtonLoadPuntoPunto.TabIndex = 46
-        Me.ButtonLoadPuntoPunto.Text = "Punto-punto"
+        Me.ButtonLoadPuntoPunto.Text = "Point-to-point"
         Me.ButtonLoadPuntoPunto.UseVisualStyleBackColor = True
         '
         'ButtonLoadMeshSimple
@@ -922,7 +922,7 @@ Partial Class Procedura_guidata
         Me.ButtonLoadMeshSimple.Name = "ButtonLoadMeshSimple"
         Me.ButtonLoadMeshSimple.Size = New System.Drawing.Size(170, 30)
         Me.ButtonLoadMeshSimple.TabIndex = 47
-        Me.ButtonLoadMeshSimple.Text = "Mesh semplice"
+        Me.ButtonLoadMeshSimple.Text = "Simple mesh"
         Me.ButtonLoadMeshSimple.UseVisualStyleBackColor = True
         '
         'Label11
@@ -931,7 +931,7 @@ Partial Class Procedura_guidata
         Me.Label11.Name = "Label11"
         Me.Label11.Size = New System.Drawing.Size(180, 20)
         Me.Label11.TabIndex = 48
-        Me.Label11.Text = "Remote I/O: ritardo (ms)"
+        Me.Label11.Text = "Remote I/O: delay (ms)"
         '
         'numRemIOdelay
         '
@@ -949,7 +949,7 @@ Partial Class Procedura_guidata
         Me.Label15.Name = "Label15"
         Me.Label15.Size = New System.Drawing.Size(180, 20)
         Me.Label15.TabIndex = 50
-        Me.Label15.Text = "Remote I/O: tentativi"
+        Me.Label15.Text = "Remote I/O: retries"
         '
         'numRemIOntent
         '
@@ -985,7 +985,7 @@ Partial Class Procedura_guidata
         Me.Label47.Name = "Label47"
         Me.Label47.Size = New System.Drawing.Size(600, 20)
         Me.Label47.TabIndex = 54
-        Me.Label47.Text = "Collegamenti digitali (massimo 20)"
+        Me.Label47.Text = "Digital links (at most 20)"
         '
         'UcZLINKlistDigitali
         '
@@ -1000,7 +1000,7 @@ Partial Class Procedura_guidata
         Me.btnDigAdd.Name = "btnDigAdd"
         Me.btnDigAdd.Size = New System.Drawing.Size(120, 36)
         Me.btnDigAdd.TabIndex = 56
-        Me.btnDigAdd.Text = "Aggiungi"
+        Me.btnDigAdd.Text = "Add"
         Me.btnDigAdd.UseVisualStyleBackColor = True
         '
         'btnDigModifica
@@ -1009,7 +1009,7 @@ Partial Class Procedura_guidata
         Me.btnDigModifica.Name = "btnDigModifica"
         Me.btnDigModifica.Size = New System.Drawing.Size(120, 36)
         Me.btnDigModifica.TabIndex = 57
-        Me.btnDigModifica.Text = "Modifica"
+        Me.btnDigModifica.Text = "Modify"
         Me.btnDigModifica.UseVisualStyleBackColor = True
         '
         'btnDigDel
@@ -1018,7 +1018,7 @@ Partial Class Procedura_guidata
         Me.btnDigDel.Name = "btnDigDel"
         Me.btnDigDel.Size = New System.Drawing.Size(120, 36)
         Me.btnDigDel.TabIndex = 58
-        Me.btnDigDel.Text = "Elimina"
+        Me.btnDigDel.Text = "Delete"
         Me.btnDigDel.UseVisualStyleBackColor = True
         '
         'btnDigSu
@@ -1027,7 +1027,7 @@ Partial Class Procedura_guidata
         Me.btnDigSu.Name = "btnDigSu"
         Me.btnDigSu.Size = New System.Drawing.Size(120, 36)
         Me.btnDigSu.TabIndex = 59
-        Me.btnDigSu.Text = "Su"
+        Me.btnDigSu.Text = "Up"
         Me.btnDigSu.UseVisualStyleBackColor = True
         '
         'btnDigGiu
@@ -1036,7 +1036,7 @@ Partial Class Procedura_guidata
         Me.btnDigGiu.Name = "btnDigGiu"
         Me.btnDigGiu.Size = New System.Drawing.Size(120, 36)
         Me.btnDigGiu.TabIndex = 60
-        Me.btnDigGiu.Text = "Giù"
+        Me.btnDigGiu.Text = "Down"
         Me.btnDigGiu.UseVisualStyleBackColor = True
         '
         'Label62
@@ -1045,7 +1045,7 @@ Partial Class Procedura_guidata
         Me.Label62.Name = "Label62"
         Me.Label62.Size = New System.Drawing.Size(600, 20)
         Me.Label62.TabIndex = 61
-        Me.Label62.Text = "Collegamenti analogici (massimo 50)"
+        Me.Label62.Text = "Analog links (at most 50)"
         '
         'UcZLINKlistAnalogiche
         '
@@ -1060,7 +1060,7 @@ Partial Class Procedura_guidata
         Me.btnAnaAdd.Name = "btnAnaAdd"
         Me.btnAnaAdd.Size = New System.Drawing.Size(120, 36)
         Me.btnAnaAdd.TabIndex = 63
-        Me.btnAnaAdd.Text = "Aggiungi"
+        Me.btnAnaAdd.Text = "Add"
         Me.btnAnaAdd.UseVisualStyleBackColor = True
         '
         'btnAnaModifica
@@ -1069,7 +1069,7 @@ Partial Class Procedura_guidata
         Me.btnAnaModifica.Name = "btnAnaModifica"
         Me.btnAnaModifica.Size = New System.Drawing.Size(120, 36)
         Me.btnAnaModifica.TabIndex = 64
-        Me.btnAnaModifica.Text = "Modifica"
+        Me.btnAnaModifica.Text = "Modify"
         Me.btnAnaModifica.UseVisualStyleBackColor = True
         '
         'btnAnaDel
@@ -1078,7 +1078,7 @@ Partial Class Procedura_guidata
         Me.btnAnaDel.Name = "btnAnaDel"
         Me.btnAnaDel.Size = New System.Drawing.Size(120, 36)
         Me.btnAnaDel.TabIndex = 65
-        Me.btnAnaDel.Text = "Elimina"
+        Me.btnAnaDel.Text = "Delete"
         Me.btnAnaDel.UseVisualStyleBackColor = True
         '
         'btnAnaSu
@@ -1087,7 +1087,7 @@ Partial Class Procedura_guidata
         Me.btnAnaSu.Name = "btnAnaSu"
         Me.btnAnaSu.Size = New System.Drawing.Size(120, 36)
         Me.btnAnaSu.TabIndex = 66
-        Me.btnAnaSu.Text = "Su"
+        Me.btnAnaSu.Text = "Up"
         Me.btnAnaSu.UseVisualStyleBackColor = True
         '
         'btnAnaGiu
@@ -1096,7 +1096,7 @@ Partial Class Procedura_guidata
         Me.btnAnaGiu.Name = "btnAnaGiu"
         Me.btnAnaGiu.Size = New System.Drawing.Size(120, 36)
         Me.btnAnaGiu.TabIndex = 67
-        Me.btnAnaGiu.Text = "Giù"
+        Me.btnAnaGiu.Text = "Down"
         Me.btnAnaGiu.UseVisualStyleBackColor = True
         '
         'Label42
@@ -1105,7 +1105,7 @@ Partial Class Procedura_guidata
         Me.Label42.Name = "Label42"
         Me.Label42.Size = New System.Drawing.Size(680, 40)
         Me.Label42.TabIndex = 68
-        Me.Label42.Text = "Configurazione pronta: inviarla all'unità o salvarla su file. Impostare i DIP switch come indicato."
+        Me.Label42.Text = "Configuration ready: send it to the unit or save it to a file. Set the DIP switches as shown."
         '
         'pSwitchC1
         '
@@ -1129,7 +1129,7 @@ Partial Class Procedura_guidata
         Me.Btn_InviaCfg.Name = "Btn_InviaCfg"
         Me.Btn_InviaCfg.Size = New System.Drawing.Size(220, 40)
         Me.Btn_InviaCfg.TabIndex = 71
-        Me.Btn_InviaCfg.Text = "Invia all'unità"
+        Me.Btn_InviaCfg.Text = "Send to the unit"
         Me.Btn_InviaCfg.UseVisualStyleBackColor = True
         '
         'btnSaveCfgFile
@@ -1138,7 +1138,7 @@ Partial Class Procedura_guidata
         Me.btnSaveCfgFile.Name = "btnSaveCfgFile"
         Me.btnSaveCfgFile.Size = New System.Drawing.Size(220, 40)
         Me.btnSaveCfgFile.TabIndex = 72
-        Me.btnSaveCfgFile.Text = "Salva su file"
+        Me.btnSaveCfgFile.Text = "Save to file"
         Me.btnSaveCfgFile.UseVisualStyleBackColor = True
         '
         'ButtonTornaMenuCfg
@@ -1147,7 +1147,7 @@ Partial Class Procedura_guidata
         Me.ButtonTornaMenuCfg.Name = "ButtonTornaMenuCfg"
         Me.ButtonTornaMenuCfg.Size = New System.Drawing.Size(220, 40)
         Me.ButtonTornaMenuCfg.TabIndex = 73
-        Me.ButtonTornaMenuCfg.Text = "Torna al menu configurazione"
+        Me.ButtonTornaMenuCfg.Text = "Back to the configuration menu"
         Me.ButtonTornaMenuCfg.UseVisualStyleBackColor = True
         '
         'pBar1
@@ -1164,7 +1164,7 @@ Partial Class Procedura_guidata
         Me.Label5.Name = "Label5"
         Me.Label5.Size = New System.Drawing.Size(600, 20)
         Me.Label5.TabIndex = 75
-        Me.Label5.Text = "Configurazione caricata: inviarla all'unità o modificarla."
+        Me.Label5.Text = "Configuration loaded: send it to the unit or modify it."
         '
         'btnSendStrum
         '
@@ -1172,7 +1172,7 @@ Partial Class Procedura_guidata
         Me.btnSendStrum.Name = "btnSendStrum"
         Me.btnSendStrum.Size = New System.Drawing.Size(220, 40)
         Me.btnSendStrum.TabIndex = 76
-        Me.btnSendStrum.Text = "Invia all'unità"
+        Me.btnSendStrum.Text = "Send to the unit"
         Me.btnSendStrum.UseVisualStyleBackColor = True
         '
         'btnChangeCfg
@@ -1181,7 +1181,7 @@ Partial Class Procedura_guidata
         Me.btnChangeCfg.Name = "btnChangeCfg"
         Me.btnChangeCfg.Size = New System.Drawing.Size(220, 40)
         Me.btnChangeCfg.TabIndex = 77
-        Me.btnChangeCfg.Text = "Modifica la configurazione"
+        Me.btnChangeCfg.Text = "Modify the configuration"
         Me.btnChangeCfg.UseVisualStyleBackColor = True
         '
         'pBar3
@@ -1198,7 +1198,7 @@ Partial Class Procedura_guidata
         Me.Label109.Name = "Label109"
         Me.Label109.Size = New System.Drawing.Size(120, 20)
         Me.Label109.TabIndex = 79
-        Me.Label109.Text = "Porta"
+        Me.Label109.Text = "Port"
         '
         'cmbModbusCom
         '
@@ -1233,7 +1233,7 @@ Partial Class Procedura_guidata
         Me.Label112.Name = "Label112"
         Me.Label112.Size = New System.Drawing.Size(120, 20)
         Me.Label112.TabIndex = 83
-        Me.Label112.Text = "Parità"
+        Me.Label112.Text = "Parity"
         '
         'cmbModbusParity
         '
@@ -1251,7 +1251,7 @@ Partial Class Procedura_guidata
         Me.Label116.Name = "Label116"
         Me.Label116.Size = New System.Drawing.Size(120, 20)
         Me.Label116.TabIndex = 85
-        Me.Label116.Text = "Bit di stop"
+        Me.Label116.Text = "Stop bits"
         '
         'numModbusStopBits
         '
@@ -1269,7 +1269,7 @@ Partial Class Procedura_guidata
         Me.Label323.Name = "Label323"
         Me.Label323.Size = New System.Drawing.Size(220, 20)
         Me.Label323.TabIndex = 87
-        Me.Label323.Text = "Versione firmware dell'unità"
+        Me.Label323.Text = "Firmware version of the unit"
         '
         'txtFWVersion
         '
@@ -1286,7 +1286,7 @@ Partial Class Procedura_guidata
         Me.lblFwCode.Name = "lblFwCode"
         Me.lblFwCode.Size = New System.Drawing.Size(220, 20)
         Me.lblFwCode.TabIndex = 89
-        Me.lblFwCode.Text = "Build del file"
+        Me.lblFwCode.Text = "Build of the file"
         '
         'txtFwCode
         '
@@ -1303,7 +1303,7 @@ Partial Class Procedura_guidata
         Me.btnSelectFWUpdate.Name = "btnSelectFWUpdate"
         Me.btnSelectFWUpdate.Size = New System.Drawing.Size(200, 36)
         Me.btnSelectFWUpdate.TabIndex = 91
-        Me.btnSelectFWUpdate.Text = "Scegli il file hex"
+        Me.btnSelectFWUpdate.Text = "Choose the hex file"
         Me.btnSelectFWUpdate.UseVisualStyleBackColor = True
         '
         'btnSendUpdateFw
@@ -1312,7 +1312,7 @@ Partial Class Procedura_guidata
         Me.btnSendUpdateFw.Name = "btnSendUpdateFw"
         Me.btnSendUpdateFw.Size = New System.Drawing.Size(200, 36)
         Me.btnSendUpdateFw.TabIndex = 92
-        Me.btnSendUpdateFw.Text = "Aggiorna il firmware"
+        Me.btnSendUpdateFw.Text = "Update the firmware"
         Me.btnSendUpdateFw.UseVisualStyleBackColor = True
         '
         'barUpdate
@@ -1328,7 +1328,7 @@ Partial Class Procedura_guidata
         Me.stopUpdate.Name = "stopUpdate"
         Me.stopUpdate.Size = New System.Drawing.Size(160, 30)
         Me.stopUpdate.TabIndex = 94
-        Me.stopUpdate.Text = "Ferma"
+        Me.stopUpdate.Text = "Stop"
         Me.stopUpdate.UseVisualStyleBackColor = True
         '
         'Label99
@@ -1337,7 +1337,7 @@ Partial Class Procedura_guidata
         Me.Label99.Name = "Label99"
         Me.Label99.Size = New System.Drawing.Size(600, 20)
         Me.Label99.TabIndex = 95
-        Me.Label99.Text = "Unità collegata: scegliere un'operazione."
+        Me.Label99.Text = "Unit connected: choose an operation."
         '
         'btnStartTest
         '
@@ -1345,7 +1345,7 @@ Partial Class Procedura_guidata
         Me.btnStartTest.Name = "btnStartTest"
         Me.btnStartTest.Size = New System.Drawing.Size(240, 40)
         Me.btnStartTest.TabIndex = 96
-        Me.btnStartTest.Text = "Test dei collegamenti"
+        Me.btnStartTest.Text = "Link test"
         Me.btnStartTest.UseVisualStyleBackColor = True
         '
         'btnStartConfigurazione
@@ -1354,7 +1354,7 @@ Partial Class Procedura_guidata
         Me.btnStartConfigurazione.Name = "btnStartConfigurazione"
         Me.btnStartConfigurazione.Size = New System.Drawing.Size(240, 40)
         Me.btnStartConfigurazione.TabIndex = 97
-        Me.btnStartConfigurazione.Text = "Configurazione"
+        Me.btnStartConfigurazione.Text = "Configuration"
         Me.btnStartConfigurazione.UseVisualStyleBackColor = True
         '
         'btnUpgrade
@@ -1363,7 +1363,7 @@ Partial Class Procedura_guidata
         Me.btnUpgrade.Name = "btnUpgrade"
         Me.btnUpgrade.Size = New System.Drawing.Size(240, 40)
         Me.btnUpgrade.TabIndex = 98
-        Me.btnUpgrade.Text = "Aggiornamento firmware"
+        Me.btnUpgrade.Text = "Firmware update"
         Me.btnUpgrade.UseVisualStyleBackColor = True
         '
         'UcZLINKstatList1
@@ -1379,7 +1379,7 @@ Partial Class Procedura_guidata
         Me.Label105.Name = "Label105"
         Me.Label105.Size = New System.Drawing.Size(140, 20)
         Me.Label105.TabIndex = 100
-        Me.Label105.Text = "Errori di lettura"
+        Me.Label105.Text = "Read errors"
         '
         'txtTestCntFailRead
         '
@@ -1396,7 +1396,7 @@ Partial Class Procedura_guidata
         Me.btnTestAzzeraCntFailRead.Name = "btnTestAzzeraCntFailRead"
         Me.btnTestAzzeraCntFailRead.Size = New System.Drawing.Size(110, 30)
         Me.btnTestAzzeraCntFailRead.TabIndex = 102
-        Me.btnTestAzzeraCntFailRead.Text = "Azzera"
+        Me.btnTestAzzeraCntFailRead.Text = "Reset"
         Me.btnTestAzzeraCntFailRead.UseVisualStyleBackColor = True
         '
         'Label110
@@ -1405,7 +1405,7 @@ Partial Class Procedura_guidata
         Me.Label110.Name = "Label110"
         Me.Label110.Size = New System.Drawing.Size(140, 20)
         Me.Label110.TabIndex = 103
-        Me.Label110.Text = "Errori di scrittura"
+        Me.Label110.Text = "Write errors"
         '
         'txtTestCntFailWrite
         '
@@ -1422,7 +1422,7 @@ Partial Class Procedura_guidata
         Me.btnTestAzzeraCntFailWrite.Name = "btnTestAzzeraCntFailWrite"
         Me.btnTestAzzeraCntFailWrite.Size = New System.Drawing.Size(110, 30)
         Me.btnTestAzzeraCntFailWrite.TabIndex = 105
-        Me.btnTestAzzeraCntFailWrite.Text = "Azzera"
+        Me.btnTestAzzeraCntFailWrite.Text = "Reset"
         Me.btnTestAzzeraCntFailWrite.UseVisualStyleBackColor = True
         '
         'pBarReading
@@ -1438,13 +1438,13 @@ Partial Class Procedura_guidata
         Me.LabelModello.Name = "LabelModello"
         Me.LabelModello.Size = New System.Drawing.Size(200, 20)
         Me.LabelModello.TabIndex = 107
-        Me.LabelModello.Text = "Modello"
+        Me.LabelModello.Text = "Model"
         '
         'ComboBoxModel
         '
         Me.ComboBoxModel.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.ComboBoxModel.FormattingEnabled = True
-        Me.ComboBoxModel.Items.AddRange(New Object() {"Versione 1", "Versione 2"})
+        Me.ComboBoxModel.Items.AddRange(New Object() {"Version 1", "Version 2"})
         Me.ComboBoxModel.Location = New System.Drawing.Point(250, 28)
         Me.ComboBoxModel.Name = "ComboBoxModel"
         Me.ComboBoxModel.Size = New System.Drawing.Size(160, 21)
@@ -1456,7 +1456,7 @@ Partial Class Procedura_guidata
         Me.btnIndietro.Name = "btnIndietro"
         Me.btnIndietro.Size = New System.Drawing.Size(100, 34)
         Me.btnIndietro.TabIndex = 109
-        Me.btnIndietro.Text = "< Indietro"
+        Me.btnIndietro.Text = "< Back"
         Me.btnIndietro.UseVisualStyleBackColor = True
         '
         'btnAvanti
@@ -1465,7 +1465,7 @@ Partial Class Procedura_guidata
         Me.btnAvanti.Name = "btnAvanti"
         Me.btnAvanti.Size = New System.Drawing.Size(100, 34)
         Me.btnAvanti.TabIndex = 110
-        Me.btnAvanti.Text = "Avanti >"
+        Me.btnAvanti.Text = "Next >"
         Me.btnAvanti.UseVisualStyleBackColor = True
         '
         'ButtonHome

@@ -26,19 +26,19 @@ Partial Class frmDigitale
         Me.chkInvert.Location = New System.Drawing.Point(20, 20)
         Me.chkInvert.Name = "chkInvert"
         Me.chkInvert.Size = New System.Drawing.Size(260, 24)
-        Me.chkInvert.Text = "Inverti il segnale"
+        Me.chkInvert.Text = "Invert the signal"
         '
         'lblFault
         '
         Me.lblFault.Location = New System.Drawing.Point(20, 56)
         Me.lblFault.Name = "lblFault"
         Me.lblFault.Size = New System.Drawing.Size(260, 20)
-        Me.lblFault.Text = "Uscita in caso di fault"
+        Me.lblFault.Text = "Output on fault"
         '
         'cmbFault
         '
         Me.cmbFault.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
-        Me.cmbFault.Items.AddRange(New Object() {"Mantieni", "0 (OFF)", "1 (ON)"})
+        Me.cmbFault.Items.AddRange(New Object() {"Hold", "0 (OFF)", "1 (ON)"})
         Me.cmbFault.Location = New System.Drawing.Point(20, 78)
         Me.cmbFault.Name = "cmbFault"
         Me.cmbFault.Size = New System.Drawing.Size(260, 21)
@@ -55,7 +55,7 @@ Partial Class frmDigitale
         Me.btnCancel.Location = New System.Drawing.Point(160, 120)
         Me.btnCancel.Name = "btnCancel"
         Me.btnCancel.Size = New System.Drawing.Size(90, 30)
-        Me.btnCancel.Text = "Annulla"
+        Me.btnCancel.Text = "Cancel"
         '
         'frmDigitale
         '
@@ -69,7 +69,7 @@ Partial Class frmDigitale
         Me.MaximizeBox = False
         Me.MinimizeBox = False
         Me.Name = "frmDigitale"
-        Me.Text = "Logica"
+        Me.Text = "Logic"
         Me.ResumeLayout(False)
 
     End Sub
