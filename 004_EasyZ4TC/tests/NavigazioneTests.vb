@@ -49,6 +49,8 @@ Public Class NavigazioneTests
             f = New EasyZ4TC.Procedura_guidata()
             f.Show()
             Assert.Equal("Non connesso", f.txtStato.Text)
+            Assert.Equal("Avanti", f.btnAvanti.Text)
+            Assert.Equal("Nessuna", f.cmbModbusParity.Items(0))
         Finally
             If prima Is Nothing Then File.Delete(ini) Else File.WriteAllText(ini, prima)
             If f IsNot Nothing Then Chiudi(f)
