@@ -53,14 +53,19 @@ namespace EasyT201DCH_HW2
         {
             if (Exists)
             {
-                // Only the English setting changes the thread cultures; any other stored value
-                // leaves the current cultures in place.
+                // The stored English or Italian setting changes the thread cultures; any other
+                // stored value leaves the current cultures in place.
                 if (IsEnglish)
                 {
                     // Both cultures are set so that number and date formatting and resource
                     // lookup use the same language.
                     Thread.CurrentThread.CurrentCulture = EngCulture;
                     Thread.CurrentThread.CurrentUICulture = EngCulture;
+                }
+                else if (Read("Language") == ita_code)
+                {
+                    Thread.CurrentThread.CurrentCulture = ItaCulture;
+                    Thread.CurrentThread.CurrentUICulture = ItaCulture;
                 }
             }
             else
@@ -124,9 +129,7 @@ namespace EasyT201DCH_HW2
         {
             get
             {
-                // CreateSpecificCulture turns the neutral "en" into a specific culture, which is
-                // not necessarily the stored en-GB code.
-                return CultureInfo.CreateSpecificCulture(eng);
+                return CultureInfo.CreateSpecificCulture(eng_code);
             }
         }
 
@@ -137,7 +140,7 @@ namespace EasyT201DCH_HW2
         {
             get
             {
-                return CultureInfo.CreateSpecificCulture(ita);
+                return CultureInfo.CreateSpecificCulture(ita_code);
             }
         }
 

@@ -134,12 +134,12 @@ namespace EasyZSG2
         {
             Waiter wait = new Waiter((Func<String>)(() =>
             {
-                // Marks that the configuration has gone through the device link, so Test stops
-                // asking.
-                synced = true;
                 try
                 {
                     ZSG2.ReadFromModbus();
+                    // Marks that the configuration has gone through the device link, so Test stops
+                    // asking.
+                    synced = true;
                 }
                 catch (Exception ex)
                 {
@@ -207,10 +207,10 @@ namespace EasyZSG2
             {
                 Waiter wait = new Waiter((Func<String>)(() =>
                 {
-                    synced = true;
                     try
                     {
                         ZSG2.ReadFromModbus();
+                        synced = true;
                     }
                     catch (Exception ex)
                     {
@@ -238,13 +238,14 @@ namespace EasyZSG2
 
                 Waiter wait = new Waiter((Func<String>)(() =>
                 {
-                    synced = true;
                     try
                     {
                         ZSG2.WriteToModbus();
+                        synced = true;
                     }
-                    catch (Exception)
+                    catch (Exception ex)
                     {
+                        return ex.Message;
                     }
                     return null;
                 }), null);
@@ -269,6 +270,7 @@ namespace EasyZSG2
                     {
                         try {
                             ReadFromRTU();
+                            if (!synced) return;
                         }
                         catch (Exception)
                         {
@@ -352,17 +354,20 @@ namespace EasyZSG2
         {
             try
             {
-                Process proc = new Process();
-                proc.EnableRaisingEvents = false;
-                // The updater is looked up at the drive root of the working directory, e.g.
-                // working in D:\Tools\Easy gives D:\ followed by ZSG2_UPDT.
-                proc.StartInfo.FileName = System.IO.Path.Combine(System.IO.Path.GetPathRoot(Directory.GetCurrentDirectory()), @"ZSG2_UPDT//myUpdateFw.exe");
-                proc.Start();
-                // The form is blocked until the updater exits.
-                proc.WaitForExit();
+                using (Process proc = new Process())
+                {
+                    proc.EnableRaisingEvents = false;
+                    // The updater is looked up at the drive root of the working directory, e.g.
+                    // working in D:\Tools\Easy gives D:\ followed by ZSG2_UPDT.
+                    proc.StartInfo.FileName = System.IO.Path.Combine(System.IO.Path.GetPathRoot(Directory.GetCurrentDirectory()), @"ZSG2_UPDT//myUpdateFw.exe");
+                    proc.Start();
+                    // The form is blocked until the updater exits.
+                    proc.WaitForExit();
+                }
             }
-            catch (Exception)
+            catch (Exception ex)
             {
+                HelperDialog.ErrorDialog(ex.Message, null);
             }
         }
 

@@ -42,6 +42,10 @@ namespace EasyZSG2 {
                     Thread.CurrentThread.CurrentCulture = EngCulture;
                     Thread.CurrentThread.CurrentUICulture = EngCulture;
                 }
+                else if (Read("Language") == ita_code) {
+                    Thread.CurrentThread.CurrentCulture = ItaCulture;
+                    Thread.CurrentThread.CurrentUICulture = ItaCulture;
+                }
             }
             else {
                 // ThreeLetterISOLanguageName yields "ita" for Italian, which is why this compares
@@ -55,8 +59,7 @@ namespace EasyZSG2 {
 
         public static bool IsEnglish {
             get {
-                // Any stored value other than en-GB, including none, counts as not English, so the
-                // culture is left unchanged.
+                // Any stored value other than en-GB, including none, counts as not English.
                 return Read("Language") == eng_code;
             }
         }
@@ -85,15 +88,14 @@ namespace EasyZSG2 {
 
         public static CultureInfo EngCulture {
             get {
-                // CreateSpecificCulture turns the neutral "en" into a specific culture so number
-                // and date formatting can use it.
-                return CultureInfo.CreateSpecificCulture(eng);
+                // A specific culture so number and date formatting can use it.
+                return CultureInfo.CreateSpecificCulture(eng_code);
             }
         }
 
         public static CultureInfo ItaCulture {
             get {
-                return CultureInfo.CreateSpecificCulture(ita);
+                return CultureInfo.CreateSpecificCulture(ita_code);
             }
         }
 

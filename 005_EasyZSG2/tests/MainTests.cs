@@ -160,13 +160,19 @@ namespace EasyZSG2.Tests
         }
 
         [Fact]
-        public void Read_DeviceGone_ShowsTheError()
+        public void ReadWriteAndTest_DeviceGone_ShowTheErrorAndOpenNoTest()
         {
             Main main = Connected();
             Device("stop", "");
-            List<string> errors = new List<string>();
-            Answer(() => Click(main, "buttonRead"), Box(DialogResult.OK, errors));
-            Assert.Contains(Port, errors.Single());
+            List<string> shown = new List<string>();
+            Answer(() => Click(main, "buttonRead"), Box(DialogResult.OK, shown));
+            Answer(() => Click(main, "buttonWrite"), Box(DialogResult.OK, shown));
+            Assert.Equal(2, shown.Count(m => m.Contains(Port)));
+            // nothing went through the link, so Test asks to read; that read fails too
+            Answer(() => Click(main, "buttonTest"), Box(DialogResult.Yes, shown), Box(DialogResult.OK, shown));
+            Assert.Equal(Resources.NO_SYNC, shown[2]);
+            Assert.Contains(Port, shown[3]);
+            Assert.Null(Application.OpenForms["ZSG2Test"]);
         }
 
         [Fact]
@@ -226,7 +232,8 @@ namespace EasyZSG2.Tests
 
                 Assert.Equal(1, Answer(() => Click(main, "italianoToolStripMenuItem"), Box(DialogResult.OK)));
                 Assert.False(Get<ToolStripMenuItem>(main, "englishToolStripMenuItem").Checked);
-                Thread.CurrentThread.CurrentCulture = Thread.CurrentThread.CurrentUICulture = CultureInfo.InvariantCulture;
+                // the stored Italian wins over an English system
+                Thread.CurrentThread.CurrentCulture = Thread.CurrentThread.CurrentUICulture = new CultureInfo("en-US");
                 Main again = Start();
                 Assert.Equal("Connetti", Get<Button>(again, "buttonConnect").Text);
                 Assert.True(Get<ToolStripMenuItem>(again, "italianoToolStripMenuItem").Checked);

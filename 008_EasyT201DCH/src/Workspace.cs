@@ -58,12 +58,17 @@ namespace EasyT201DCH
         {
             if (Workspace.Exists)
             {
-                // With saved settings only English switches the thread; any other stored value
-                // leaves the culture Windows gave the thread in place.
+                // With saved settings English or Italian switches the thread; any other stored
+                // value leaves the culture Windows gave the thread in place.
                 if (IsEnglish)
                 {
                     Thread.CurrentThread.CurrentCulture = EngCulture;
                     Thread.CurrentThread.CurrentUICulture = EngCulture;
+                }
+                else if (Read("Language") == ita_code)
+                {
+                    Thread.CurrentThread.CurrentCulture = ItaCulture;
+                    Thread.CurrentThread.CurrentUICulture = ItaCulture;
                 }
             }
             else 
@@ -118,7 +123,7 @@ namespace EasyT201DCH
         }
 
         /// <summary>English culture.</summary>
-        public static new CultureInfo EngCulture { get { return CultureInfo.CreateSpecificCulture(eng); } }
+        public static new CultureInfo EngCulture { get { return CultureInfo.CreateSpecificCulture(eng_code); } }
         
         /// <summary>Italian culture.</summary>
         public static new CultureInfo ItaCulture { get { return CultureInfo.CreateSpecificCulture(ita_code); } }

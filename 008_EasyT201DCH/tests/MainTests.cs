@@ -87,7 +87,7 @@ namespace EasyT201DCH.Tests
             Main main = Start(CultureInfo.InvariantCulture);
             Choose(main, "italianoToolStripMenuItem");
             Assert.True(Item(main, "italianoToolStripMenuItem").Checked);
-            Assert.Equal("Lingua", Item(Start(CultureInfo.InvariantCulture), "linguaToolStripMenuItem").Text);
+            Assert.Equal("Lingua", Item(Start(new CultureInfo("en-US")), "linguaToolStripMenuItem").Text);
 
             Choose(main, "englishToolStripMenuItem");
             Assert.False(Item(main, "italianoToolStripMenuItem").Checked);
