@@ -381,6 +381,8 @@ Partial Public Class Procedura_guidata
 
             reply = mRtu.Write_Single_Register(67, 43948)
         Catch ex As Exception
+        Finally
+            If mCom.Serial_isOpen Then mCom.Serial_Close()
         End Try
     End Sub
 

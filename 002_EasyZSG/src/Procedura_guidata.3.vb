@@ -713,10 +713,11 @@ Partial Public Class Procedura_guidata
     Private Sub checkVersione()
         Dim v As Version = Nothing
         Dim url As String = ""
+        Dim objXml As Xml.XmlTextReader = Nothing
         Try
             Dim strUrl As String
             strUrl = clsINI.INI_LEGGI(inifile, sezGenerale, keyUpdate, "")
-            Dim objXml As New Xml.XmlTextReader(strUrl)
+            objXml = New Xml.XmlTextReader(strUrl)
             ' A DOCTYPE in the update file is skipped instead of raising an exception.
             objXml.DtdProcessing = DtdProcessing.Ignore
 
@@ -766,7 +767,7 @@ Partial Public Class Procedura_guidata
             End If
 
         Catch ex As Exception
-
+            If objXml IsNot Nothing Then objXml.Close()
             visualizzaMsgErrore(My.Resources.Aggiornamento, ex)
         End Try
 
@@ -842,7 +843,11 @@ Partial Public Class Procedura_guidata
     ''' </summary>
     Private Sub ButtonGetTareRAM_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonGetTareRAM.Click
         Timer4.Stop()
-        GetTareRAM()
+        Try
+            GetTareRAM()
+        Catch ex As Exception
+            visualizzaMsgErrore(My.Resources.NonConnessoaZSG, ex)
+        End Try
         Timer4.Start()
     End Sub
 
@@ -851,12 +856,20 @@ Partial Public Class Procedura_guidata
     ''' </summary>
     Private Sub ButtonGetTareFLASH_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonGetTareFLASHUNKNOWN.Click, ButtonGetTareKnown.Click
         Timer4.Stop()
-        GetTareFLASH()
+        Try
+            GetTareFLASH()
+        Catch ex As Exception
+            visualizzaMsgErrore(My.Resources.NonConnessoaZSG, ex)
+        End Try
         Timer4.Start()
     End Sub
     Private Sub ButtonGetKnown_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonGetKnown.Click
         Timer4.Stop()
-        GetFullScaleFLASH()
+        Try
+            GetFullScaleFLASH()
+        Catch ex As Exception
+            visualizzaMsgErrore(My.Resources.NonConnessoaZSG, ex)
+        End Try
         Timer4.Start()
     End Sub
     ''' <summary>

@@ -692,6 +692,8 @@ Partial Public Class Procedura_guidata
                 Return True
 
             End If
+            mCom.Serial_Close()
+            Return False
 
         Catch ex As System.Exception
             If mCom.Serial_isOpen Then

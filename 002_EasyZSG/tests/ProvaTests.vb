@@ -28,6 +28,11 @@ Public Class ProvaTests
                 f.ButtonGetTareRAM.PerformClick()
                 Assert.Equal(49594, Dispositivo.Registro(67, 49594))
                 Assert.True(f.Timer4.Enabled)
+                ' no port selected: the failed tare is reported and polling goes on
+                f.cmbModbusCom.SelectedIndex = -1
+                f.ButtonGetTareRAM.PerformClick()
+                Assert.Contains(EasyZSG.My.Resources.NonConnessoaZSG, r.Messaggi)
+                Assert.True(f.Timer4.Enabled)
                 f.btnIndietro.PerformClick()
                 Assert.Same(f.TabPage27, Pagina(f))
                 Assert.False(f.Timer4.Enabled)
