@@ -8,15 +8,17 @@ Class NoTabTextBox
     Inherits TextBox
     <System.Security.Permissions.UIPermission(System.Security.Permissions.SecurityAction.Demand, Window:=System.Security.Permissions.UIPermissionWindow.AllWindows)> _
     Protected Overrides Sub WndProc(ByRef m As Message)
-        ' Focus messages are handled here and never passed to the base TextBox. Every other
-        ' message goes on unchanged.
+        ' Focus messages are handled here and then passed to the base TextBox, like every other
+        ' message.
         Const WM_SETFOCUS As Integer = &H7
         Const WM_KILLFOCUS As Integer = &H8
         Select Case m.Msg
             Case WM_SETFOCUS
                 OnMyEnter()
+                MyBase.WndProc(m)
             Case WM_KILLFOCUS
                 OnMyLeave()
+                MyBase.WndProc(m)
             Case Else
                 MyBase.WndProc(m)
         End Select
@@ -43,8 +45,10 @@ Class TextBoxGotFocusLostFocus
         Select Case m.Msg
             Case WM_SETFOCUS
                 OnMyEnter()
+                MyBase.WndProc(m)
             Case WM_KILLFOCUS
                 OnMyLeave()
+                MyBase.WndProc(m)
             Case Else
                 MyBase.WndProc(m)
         End Select

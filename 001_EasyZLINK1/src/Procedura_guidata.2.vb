@@ -499,6 +499,7 @@ Partial Public Class Procedura_guidata
     ''' to the MCU, and the port is closed before the buttons are enabled again.
     ''' </summary>
     Private Sub doneUpdate(ByVal success As Boolean)
+        Timer6.Stop()
         Timer1.Stop()
         Timer5.Stop()
         serialCommProc.portClose()

@@ -289,9 +289,8 @@ Public Class SerialCommandProcessor
         For Each item As String In items
             cbox.Items.Add(CObj(item))
         Next                          ' An Object holds the item.
-        ' With no serial ports the list is empty, and setting SelectedIndex to 0 throws
-        ' ArgumentOutOfRangeException.
-        cbox.SelectedIndex = 0
+        ' With no serial ports the list stays empty and nothing is selected.
+        If cbox.Items.Count > 0 Then cbox.SelectedIndex = 0
     End Sub
 
     Public Sub ListBaudRateOptions(ByVal cbox As ComboBox)
@@ -399,7 +398,7 @@ Public Class SerialCommandProcessor
     ''' </summary>
     Public Sub UpdateFirmware()
         If (mProgramRunning = False) Then
-            ' Set only when the Write Signature reply is handled.
+            ' Set only when the Write Signature reply is handled without an error code.
             mUpdateAppFW = False
             _start_program(_ACT_UPDATE)
             _programEnableBootloader()
@@ -530,8 +529,8 @@ Public Class SerialCommandProcessor
     '
     '--------------------------------------------------------------------------------------
     Private Sub _writeToSerialPort(ByVal numBytes As Integer)
-        ' With the port closed nothing is sent and mResponsePending is left unchanged, so
-        ' ResponseTimeoutCheck does not count down.
+        ' With the port closed, or when the write fails, nothing is sent and no reply can come, so
+        ' the running program is aborted.
         If (mSerialPort.IsOpen) Then
             Try
                 ' Set before Write because the reply can be processed on the DataReceived thread
@@ -540,7 +539,11 @@ Public Class SerialCommandProcessor
                 mSerialPort.Write(mTransmitBuffer, 0, numBytes)
             Catch ex As Exception
                 mResponsePending = False
+                _abort_program()
             End Try
+        Else
+            mResponsePending = False
+            _abort_program()
         End If
     End Sub
 
@@ -600,7 +603,7 @@ Public Class SerialCommandProcessor
         nextpageaddr = CUInt(((startaddr + 512) And &HFFFFFE00UI))
         ' Start 0x0400 with end 0x1000 gives 0x0600 - 0x0400 = 512 bytes. Start 0x0E00 with end
         ' 0x0F10 gives 0x110 + 1 = 273 bytes.
-        If (endaddr > (nextpageaddr)) Then
+        If (endaddr >= (nextpageaddr)) Then
             'More than 1 page is being written
             pagesize = CUInt(((nextpageaddr) - startaddr))
         Else
@@ -638,9 +641,11 @@ Public Class SerialCommandProcessor
         mProgramPageBlockIndex = 0
         mProgramPageCRC = 0
 
-        ' Aborting a still pending request also closes the port.
+        ' Aborting a still pending request also closes the port, so it is opened again for the
+        ' program's first request.
         If mResponsePending = True Then
             _abort_request()
+            OpenSerialPort()
         Else
             mResponseTimeout = 0
         End If
@@ -995,7 +1000,8 @@ Public Class SerialCommandProcessor
 
             ' The range is clamped to FW_START_ADDR (0x0400, page 2) and FW_END_ADDR (0xFBFD).
             ' Page 125 (0xFA00) thus gets 0x1FD + 1 = 510 bytes ending at 0xFBFD, and block writes
-            ' never reach the signature bytes, which Write Signature sets.
+            ' never reach the signature bytes, which Write Signature sets. Pages 126 and 127 are
+            ' not written.
             mProgramStartAddr = _computePageStartAddrFromAddr(mHexImage.AppFWstartAddr)
             If (mProgramStartAddr < FW_START_ADDR) Then
                 mProgramStartAddr = FW_START_ADDR
@@ -1011,7 +1017,7 @@ Public Class SerialCommandProcessor
                 tempProgramPageIndex += 1
             End While
 
-            If (tempProgramPageIndex < 128) AndAlso (mHexImage.PageSpecified512(CInt(tempProgramPageIndex)) = True) Then
+            If (tempProgramPageIndex < 128) AndAlso (mHexImage.PageSpecified512(CInt(tempProgramPageIndex)) = True) AndAlso (_computePageStartAddrFromPageIndex(tempProgramPageIndex) < mProgramEndAddr) Then
                 tempProgramPageAddr = _computePageStartAddrFromPageIndex(tempProgramPageIndex)
                 'Update variables for the state=_STS_ERASE_PAGE
                 mProgramStatus = _STS_ERASE_PAGE
@@ -1125,14 +1131,14 @@ Public Class SerialCommandProcessor
             Dim tempProgramPageAddr As UInteger
             Dim tempProgramPageIndex As UInteger
 
-            ' The search resumes after the page just verified. When no specified page remains, the
-            ' signature is written, which ends the update.
+            ' The search resumes after the page just verified. When no specified page remains
+            ' before the clamped end address, the signature is written, which ends the update.
             tempProgramPageIndex = CUInt((mProgramPageIndex + 1))
             While (tempProgramPageIndex < 128) AndAlso (mHexImage.PageSpecified512(CInt(tempProgramPageIndex)) = False)
                 tempProgramPageIndex += 1
             End While
 
-            If (tempProgramPageIndex < 128) AndAlso (mHexImage.PageSpecified512(CInt(tempProgramPageIndex)) = True) Then
+            If (tempProgramPageIndex < 128) AndAlso (mHexImage.PageSpecified512(CInt(tempProgramPageIndex)) = True) AndAlso (_computePageStartAddrFromPageIndex(tempProgramPageIndex) < mProgramEndAddr) Then
                 tempProgramPageAddr = _computePageStartAddrFromPageIndex(tempProgramPageIndex)
                 'Update variables for the state=_STS_ERASE_PAGE
                 mProgramStatus = _STS_ERASE_PAGE
@@ -1149,7 +1155,8 @@ Public Class SerialCommandProcessor
                 mProgramPageBlockIndex = 0
                 mProgramPageCRC = mHexImage.GetHexImagePartialCRC(mProgramPageAddr, 512)
 
-                ' Page 127 is written without an erase command; block writing starts at once.
+                ' Page 127 would be written without an erase command, but it lies past the clamped
+                ' end address and is never chosen.
                 If tempProgramPageIndex = 127 Then
                     _programWriteFlashBlock()
                 Else
@@ -1267,8 +1274,8 @@ Public Class SerialCommandProcessor
     Private Sub SerialPort_DataReceived(ByVal sender As Object, ByVal e As SerialDataReceivedEventArgs)
         ' Runs on the thread SerialPort uses for DataReceived, not the UI thread. _processCommand,
         ' the next request and every state field and output property are therefore written from
-        ' that thread. A caught exception is only written to the debug output, and the request
-        ' stays pending until ResponseTimeoutCheck expires it.
+        ' that thread. A caught exception is written to the debug output. A request still pending
+        ' is left to ResponseTimeoutCheck; with none pending, the running program is aborted.
         Dim bytesInBuffer As Integer
 
         Try
@@ -1304,6 +1311,7 @@ Public Class SerialCommandProcessor
             End If
         Catch ex As Exception
             Debug.WriteLine("Error reading from COM port. Original error: " + ex.Message)
+            If (mResponsePending = False) Then _abort_program()
         End Try
     End Sub
 
@@ -1483,7 +1491,7 @@ Public Class SerialCommandProcessor
             mResponsePending = False
 
             If (mProgramRunning = True) Then
-                mUpdateAppFW = True
+                mUpdateAppFW = (mResponseError = False)
                 _finish_program()
 
             End If

@@ -146,7 +146,7 @@ Public Class frmINOUT
             cmbAnaSize.Enabled = True
             numMBbit.Visible = False
             lblMBbit.Visible = False
-        Else
+        ElseIf cmbRisorsaDispositivo.SelectedIndex <> -1 Then
             'altro dispositivo
             stRisorsa = CStr(cmbRisorsaDispositivo.SelectedItem)
             ' The selected device and resource pair must exist in moduli, or a is Nothing here.
@@ -203,7 +203,7 @@ Public Class frmINOUT
             cmbAnaSize.Visible = False
             numMBbit.Visible = False
             lblMBbit.Visible = False
-        Else
+        ElseIf cmbRisorsaDispositivo.SelectedIndex <> -1 Then
             'altro dispositivo
             stRisorsa = CStr(cmbRisorsaDispositivo.SelectedItem)
             a = ricercaModuloDigitale(stDispositivo, stRisorsa)

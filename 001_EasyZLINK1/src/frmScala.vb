@@ -88,7 +88,7 @@ Public Class frmScala
 
 
     Private Sub set32u(ByRef n As NumericUpDown, ByVal v As Integer, ByVal b As Boolean)
-        n.Maximum = 4294967296L
+        n.Maximum = 4294967295L
         n.Minimum = 0
 
         If b Then
@@ -115,7 +115,7 @@ Public Class frmScala
         cmbAnaSize.SelectedIndex = c.tipo
         updateAnaSize(False)
         ' For S16, stored values above 32767 are read as two's complement, for example 65535
-        ' becomes -1. This rewrites c.scala itself.
+        ' becomes -1. This rewrites c.scala and c.fault themselves.
         If c.tipo = 2 Then
             If c.scala(0) > 32767 Then
                 c.scala(0) = -(65536 - c.scala(0))
@@ -128,6 +128,9 @@ Public Class frmScala
             End If
             If c.scala(3) > 32767 Then
                 c.scala(3) = -(65536 - c.scala(3))
+            End If
+            If c.fault > 32767 Then
+                c.fault = -(65536 - c.fault)
             End If
         End If
         ' The limits must already suit the type, because a Value outside Minimum to Maximum

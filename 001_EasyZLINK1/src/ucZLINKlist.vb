@@ -14,6 +14,7 @@ Public Class ucZLINKlist
         For i = 0 To items.Length - 1 Step 1
             x = items(i)
             Me.Controls.Remove(x)
+            x.Dispose()
         Next
         ReDim items(-1)
         next_item = 0
@@ -51,6 +52,7 @@ Public Class ucZLINKlist
 
         x = items(pos)
         Me.Controls.Remove(x)
+        x.Dispose()
         If next_item > 1 Then
             For i = 0 To pos - 1
                 v(i) = items(i)

@@ -30,4 +30,28 @@ Public Class AvvioTests
             Assert.Equal(2, u.Messaggi.Count)
         End Using
     End Sub
+
+    ''' <summary>The text boxes of Controlli.vb keep the focus events of a TextBox.</summary>
+    <Fact>
+    Public Sub Caselle_di_testo_ricevono_il_fuoco()
+        Using f As New Form()
+            Dim a As New NoTabTextBox(), b As New TextBoxGotFocusLostFocus With {.Top = 40}
+            Dim eventi As New List(Of String)
+            AddHandler a.GotFocus, Sub() eventi.Add("a+")
+            AddHandler a.LostFocus, Sub() eventi.Add("a-")
+            AddHandler b.GotFocus, Sub() eventi.Add("b+")
+            AddHandler DirectCast(b, TextBox).LostFocus, Sub() eventi.Add("b-")
+            f.Controls.AddRange({a, b})
+            f.Show()
+            Ui.Pompa(200)
+            a.Focus()
+            Ui.Pompa(100)
+            b.Focus()
+            Ui.Pompa(100)
+            a.Focus()
+            Ui.Pompa(100)
+            Assert.True(b.NewFocus And b.LostFocus)
+            Assert.Equal({"a+", "a-", "b+", "b-", "a+"}, eventi.SkipWhile(Function(x) x <> "a+"))
+        End Using
+    End Sub
 End Class

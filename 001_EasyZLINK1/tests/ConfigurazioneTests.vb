@@ -341,23 +341,28 @@ Public Class ConfigurazioneTests
         End Using
     End Sub
 
+    ''' <summary>Loads the configuration text from a file and goes on to the page of the digital links.</summary>
+    Private Shared Sub CaricaFinoAiDigitali(u As Ui, testo As String)
+        Dim p As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".cfg")
+        File.WriteAllText(p, testo)
+        u.F.ButtonTornaMenuCfg.PerformClick()
+        u.F.btnModCfg.PerformClick()
+        u.Poi(Sub(d) Ui.File(d, p))
+        u.F.btnLoadFile.PerformClick()
+        u.F.btnChangeCfg.PerformClick()
+        u.F.btnAvanti.PerformClick()
+        u.F.btnAvanti.PerformClick()
+    End Sub
+
     <Fact>
     Public Sub Modifica_di_un_collegamento_digitale_tiene_il_tipo()
         Using u As New Ui()
             NuovaOffline(u)
             Imposta(u)
-            Dim p As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".cfg")
             Dim testo As String = Salva(u)
             Dim i As Integer = testo.IndexOf("Tipo=0", testo.IndexOf("[DIGITALE1]"))
             testo = testo.Remove(i, 6).Insert(i, "Tipo=1")
-            File.WriteAllText(p, testo)
-            u.F.ButtonTornaMenuCfg.PerformClick()
-            u.F.btnModCfg.PerformClick()
-            u.Poi(Sub(d) Ui.File(d, p))
-            u.F.btnLoadFile.PerformClick()
-            u.F.btnChangeCfg.PerformClick()
-            u.F.btnAvanti.PerformClick()
-            u.F.btnAvanti.PerformClick()
+            CaricaFinoAiDigitali(u, testo)
 
             ' Modify with OK and no change in the three dialogs: the file saved is the one loaded.
             Righe(u.F.UcZLINKlistDigitali)(0).selezionata(True)
@@ -368,6 +373,40 @@ Public Class ConfigurazioneTests
             u.F.btnAvanti.PerformClick()
             u.F.btnAvanti.PerformClick()
             Assert.Equal(testo, Salva(u))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Modifica_di_collegamenti_caricati_con_valori_fuori_libreria()
+        Using u As New Ui()
+            NuovaOffline(u)
+            Imposta(u)
+            ' The first digital source on a register no library resource has; the S16 fault -5
+            ' stored as its 16-bit word.
+            Dim testo As String = Salva(u)
+            Dim i As Integer = testo.IndexOf("SrgMBreg=", testo.IndexOf("[DIGITALE1]")) + 9
+            CaricaFinoAiDigitali(u, testo.Insert(i, "7").Replace("Fault=-5", "Fault=65531"))
+
+            Righe(u.F.UcZLINKlistDigitali)(0).selezionata(True)
+            u.Poi(Sub(d)
+                      Dim f = DirectCast(d, frmINOUT)
+                      Assert.Equal(1, f.cmbTipoDispositivo.SelectedIndex)
+                      Assert.Equal(-1, f.cmbRisorsaDispositivo.SelectedIndex)
+                      f.btnCancel.PerformClick()
+                  End Sub)
+            u.F.btnDigModifica.PerformClick()
+
+            u.F.btnAvanti.PerformClick()
+            Righe(u.F.UcZLINKlistAnalogiche)(0).selezionata(True)
+            u.Poi(Sub(d) d.DialogResult = DialogResult.OK)
+            u.Poi(Sub(d) d.DialogResult = DialogResult.OK)
+            u.Poi(Sub(d)
+                      Dim f = DirectCast(d, frmScala)
+                      Assert.Equal(-100D, f.numIngressoInizioScala.Value)
+                      Assert.Equal(-5D, f.numFault.Value)
+                      f.btnCancel.PerformClick()
+                  End Sub)
+            u.F.btnAnaModifica.PerformClick()
         End Using
     End Sub
 
