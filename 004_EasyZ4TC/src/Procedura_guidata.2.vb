@@ -34,15 +34,17 @@ Partial Public Class Procedura_guidata
     ''' refusal.
     ''' </summary>
     Public Function visualizzaConfermaMsg(ByVal s As String) As Boolean
-        Dim v As New frmVisualizzaMessaggio(2, s, Me.Location, Me.Size)
-        If (Not v.ShowDialog() = Windows.Forms.DialogResult.OK) Then
-            Return False
-        End If
+        Using v As New frmVisualizzaMessaggio(2, s, Me.Location, Me.Size)
+            If (Not v.ShowDialog() = Windows.Forms.DialogResult.OK) Then
+                Return False
+            End If
+        End Using
         Return True
     End Function
     Public Sub visualizzaMsg(ByVal s As String)
         Dim v As New frmVisualizzaMessaggio(1, s, Me.Location, Me.Size)
         v.ShowDialog()
+        v.Dispose()
     End Sub
     ''' <summary>
     ''' The message comes first. The full exception text follows in a second dialog only when ex is
@@ -51,9 +53,11 @@ Partial Public Class Procedura_guidata
     Public Sub visualizzaMsgErrore(ByVal s As String, ByVal ex As Exception)
         Dim v As New frmVisualizzaMessaggio(1, s, Me.Location, Me.Size)
         v.ShowDialog()
+        v.Dispose()
         If ex IsNot Nothing Then
             v = New frmVisualizzaMessaggio(1, ex.ToString, Me.Location, Me.Size)
             v.ShowDialog()
+            v.Dispose()
         End If
     End Sub
 #End Region

@@ -128,6 +128,28 @@ Public Class FileTests
         End Try
     End Sub
 
+    ''' <summary>Parity 1 Odd, 2 Even: reading from the module opens the port with the parity chosen.</summary>
+    <Theory>
+    <InlineData(1, IO.Ports.Parity.Odd)>
+    <InlineData(2, IO.Ports.Parity.Even)>
+    Public Sub Lettura_con_la_parita_scelta(indice As Integer, parita As IO.Ports.Parity)
+        Modulo.Avvia()
+        Dim f = Apri()
+        Try
+            Using r As New Risponditore()
+                Connetti(f, r, parita:=indice)
+                f.btnModCfg.PerformClick()
+                f.btnLoadStrum.PerformClick()
+                Assert.Same(f.TabPage29, Pagina(f))
+                Dim campo = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+                Dim com = GetType(EasyZ4TC.Procedura_guidata).GetField("mCom", campo).GetValue(f)
+                Assert.Equal(parita, DirectCast(com.GetType().GetField("Porta", campo).GetValue(com), IO.Ports.SerialPort).Parity)
+            End Using
+        Finally
+            Chiudi(f)
+        End Try
+    End Sub
+
     ''' <summary>An input type the combo does not hold is a read error: back to the start menu.</summary>
     <Fact>
     Public Sub Tipo_ingresso_sconosciuto_dal_modulo()

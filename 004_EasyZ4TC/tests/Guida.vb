@@ -21,12 +21,12 @@ Public Module Guida
     End Function
 
     ''' <summary>Welcome page -> Next -> manual connection to the simulated module at address 1.</summary>
-    Public Sub Connetti(f As EasyZ4TC.Procedura_guidata, r As Risponditore, Optional indirizzo As Integer = 1, Optional verifica As Boolean = True)
+    Public Sub Connetti(f As EasyZ4TC.Procedura_guidata, r As Risponditore, Optional indirizzo As Integer = 1, Optional verifica As Boolean = True, Optional parita As Integer = 0)
         f.btnAvanti.PerformClick()
         f.btnRicercaMan.PerformClick()
         f.cmbModbusCom.SelectedItem = Modulo.Porta
         f.cmbModbusBaud.SelectedIndex = 3
-        f.cmbModbusParity.SelectedIndex = 0
+        f.cmbModbusParity.SelectedIndex = parita
         f.numModbusAddr.Value = indirizzo
         f.btnAvanti.PerformClick()
         If verifica Then

@@ -213,8 +213,8 @@ Public Class frmTCPcfgItem
     End Sub
 
     Private Sub numTCPreg_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles numTCPreg.ValueChanged
-        If tcpregDisable Then Exit Sub
         lblTCPaddrDratefen.Text = String.Format("{0}", 40000 + numTCPreg.Value)
+        If tcpregDisable Then Exit Sub
         ' This is the one-based register of the item being edited, so its own register is not
         ' treated as taken.
         If indirizzoTCPesclusoAttivo And numTCPreg.Value = indirizzoTCPescluso Then Exit Sub

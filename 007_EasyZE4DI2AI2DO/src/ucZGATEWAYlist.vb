@@ -30,6 +30,7 @@ Public Class ucZGATEWAYlist
         For i = 0 To items.Length - 1
             Dim x As ucZGATEWAYitem = items(i)
             Controls.Remove(x)
+            x.Dispose()
         Next
         items = {}
         next_item = 0
@@ -59,6 +60,7 @@ Public Class ucZGATEWAYlist
         Dim i As Integer
 
         Me.Controls.Remove(x)
+        x.Dispose()
         If (next_item > 1) Then
             For i = 0 To pos - 1
                 t(i) = items(i)

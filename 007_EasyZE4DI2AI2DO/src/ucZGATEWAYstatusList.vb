@@ -13,6 +13,7 @@ Public Class ucZGATEWAYstatusList
         For i = 0 To items.Length - 1
             Dim x As ucZGATEWAYstatusItem = items(i)
             Controls.Remove(x)
+            x.Dispose()
         Next
         items = {}
     End Sub

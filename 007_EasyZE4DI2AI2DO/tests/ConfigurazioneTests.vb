@@ -175,4 +175,25 @@ Public Class ConfigurazioneTests
         f.btnSendStrum.PerformClick()
         Assert.Same(f.TabPage30, Pagina())
     End Sub
+
+    ''' <summary>Un registro TCP già occupato passa al primo libero, e l'etichetta mostra quello.</summary>
+    <Fact>
+    Public Sub Registro_TCP_occupato_passa_al_libero()
+        Dim cfg = {New clsTCPitem With {.tcp_reg_addr = 0, .rs485_data_type = 2}}
+        Using d As New frmTCPcfgItem(cfg, 1, New ArrayList(), {"Libero"}, New ArrayList(), "Voce", {"A", "B", "C", "D"}, Point.Empty, New Point(800, 600))
+            d.numTCPreg.Value = 2
+            Assert.Equal(3D, d.numTCPreg.Value)
+            Assert.Equal("40003", d.lblTCPaddrDratefen.Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Lista_stato_svuotata_libera_le_righe()
+        Using l As New ucZGATEWAYstatusList()
+            l.Init(2)
+            Dim righe = l.items
+            l.clear()
+            Assert.True(righe.All(Function(r) r.IsDisposed))
+        End Using
+    End Sub
 End Class
