@@ -14,7 +14,6 @@ namespace EasyT201DCH_HW2
     internal class Workspace : it.seneca.simpleworkspace.Workspace
     {
         private static EasyIniReader ini;
-        private const string eng = "en";
         private const string ita = "ita";
         private const string eng_code = "en-GB";
         private const string ita_code = "it-IT";

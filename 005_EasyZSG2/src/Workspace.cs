@@ -10,7 +10,6 @@ using System.Globalization;
 namespace EasyZSG2 {
     class Workspace : it.seneca.simpleworkspace.Workspace {
 
-        private const string eng = "en";
         private const string ita = "ita";
 
         private const string eng_code = "en-GB";

@@ -13,9 +13,6 @@ namespace EasyT201DCH
 
     class Workspace : it.seneca.simpleworkspace.Workspace
     {
-        /// <summary>Abbreviation of the English language.</summary>
-        private const string eng = "en";
-
         /// <summary>Abbreviation of the Italian language.</summary>
         private const string ita = "ita";
 
