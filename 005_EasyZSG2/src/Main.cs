@@ -62,8 +62,8 @@ namespace EasyZSG2
             Workspace.Configure(WorkspaceDirectory.Documents, @"Northwind\EASY ZSG2", "EASY_ZSG2", 100, "Workspace.xml");
             Workspace.SetCulture();
             InitializeComponent();
-            Text = String.Format("EASY Z-SG2 / Z-SG2-L (ver. {0})", Workspace.Version);
-            HelperDialog.DialogTitle = "ZSG2";
+            Text = String.Format(Const.TITLE, Workspace.Version);
+            HelperDialog.DialogTitle = Const.NAME;
             // The two language items are kept mutually exclusive by mirroring Workspace.IsEnglish.
             italianoToolStripMenuItem.Checked = !Workspace.IsEnglish;
             englishToolStripMenuItem.Checked = Workspace.IsEnglish;
@@ -160,7 +160,7 @@ namespace EasyZSG2
             //Apri...
             //open_project
             String filename = EasyHelperUI.OpenFile(
-                    "EASY Z-SG2 (*.zsg2)|*.zsg2|All files (*.*)|*.*",
+                    Const.FILTER,
                     Workspace.Documents());
 
             if (filename != null)
@@ -181,8 +181,8 @@ namespace EasyZSG2
         {
             //Salva Configurazione..
             String filename = EasyHelperUI.SaveAs(
-                    "EASY Z-SG2 (*.zsg2)|*.zsg2|All files (*.*)|*.*",
-                    Workspace.Documents(), project == null ? "project-zsg2" : project);
+                    Const.FILTER,
+                    Workspace.Documents(), project == null ? Const.PROJECT : project);
 
             if (filename != null)
             {
@@ -302,7 +302,7 @@ namespace EasyZSG2
         {
             //open_project
             String filename = EasyHelperUI.OpenFile(
-                    "EASY Z-SG2 (*.zsg2)|*.zsg2|All files (*.*)|*.*",
+                    Const.FILTER,
                     Workspace.Documents());
 
             if (filename != null)

@@ -69,9 +69,9 @@ namespace EasyZSG2 {
         /// </summary>
         static EasyIniReader EasyIniReader() {
             if (ini == null) {
-                var existing = Path.Combine(Documents(), @"EASY ZSG2.ini");
+                var path = Path.Combine(Documents(), @"EASY ZSG2.ini");
                 if (!Directory.Exists(Documents())) Directory.CreateDirectory(Documents());
-                ini = new EasyIniReader(existing);
+                ini = new EasyIniReader(path);
             }
             return ini;
         }
