@@ -24,7 +24,7 @@ namespace EasyT201DCH_HW2
         {
             // Personal is the user's Documents folder; the folder is created on every call if it
             // is missing.
-            string documents = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.Personal), "Contoso\\EASY T201DCH_MU");
+            string documents = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.Personal), Const.DOCUMENTS);
 
             if (!Directory.Exists(documents))
             {
