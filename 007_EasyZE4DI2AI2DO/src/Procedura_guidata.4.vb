@@ -6,7 +6,7 @@ Partial Public Class Procedura_guidata
     Public Shared default_ini As String = Path.Combine(Path.GetDirectoryName(Application.ExecutablePath), "default.ze4d")
 
     ''' <summary>
-    ''' Mappa dei registri della configurazione, scelta qui (le fonti non ne hanno una): dal
+    ''' Mappa dei registri della configurazione: dal
     ''' registro cfgRegBase in poi, i valori delle pagine nell'ordine delle pagine (Ethernet,
     ''' Modbus-TCP, RS485, ingressi analogici, ingressi digitali, uscite), un registro per valore
     ''' (numeri a 16 bit, combo = indice, casella = 0/1) e 16 registri per la password del MAC

@@ -1,5 +1,5 @@
 ''' <summary>
-''' Configurazione (issue 8): menu, file, lettura e invio al modulo, riepilogo.
+''' Configurazione: menu, file, lettura e invio al modulo, riepilogo.
 ''' </summary>
 <Collection("Dispositivo")>
 Public Class ConfigurazioneTests

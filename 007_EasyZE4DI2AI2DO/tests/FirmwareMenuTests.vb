@@ -1,5 +1,5 @@
 ''' <summary>
-''' Aggiornamento del firmware e menu (issue 7).
+''' Aggiornamento del firmware e menu.
 ''' </summary>
 <Collection("Dispositivo")>
 Public Class FirmwareMenuTests

@@ -1,5 +1,5 @@
 ''' <summary>
-''' Lavori del programma attraverso il form (issue 7): avvio e navigazione, ricerca, tipo di modulo,
+''' Lavori del programma attraverso il form: avvio e navigazione, ricerca, tipo di modulo,
 ''' pagine Ethernet/TCP, test dal vivo, preset, firmware, menu.
 ''' </summary>
 <Collection("Dispositivo")>
