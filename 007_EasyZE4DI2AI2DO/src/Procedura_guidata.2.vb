@@ -16,7 +16,6 @@ Partial Public Class Procedura_guidata
         ' It is restarted only after a step succeeds, so any failure or return ends the
         ' upload.
         TimerDwn.Stop()
-        Dim startTime As Long = DateTime.Now.Ticks
         Try
             ' steps of 128 byte
             If firmwareUpdateIndex = 0 Then
@@ -119,10 +118,8 @@ Partial Public Class Procedura_guidata
                 Return
             End If
 
-            Dim dTime As Long = DateTime.Now.Ticks - startTime
             TimerDwn.Start()
         Catch ex As Exception
-            Dim exc As Exception = ex
             stopUpdate.Visible = False
             barUpdate.Visible = False
             ButtonHome.Enabled = True
@@ -134,7 +131,7 @@ Partial Public Class Procedura_guidata
                 mCom.Serial_Close()
             Catch ex2 As Exception
             End Try
-            visualizzaMsgErrore(My.Resources.UpdateFail, exc)
+            visualizzaMsgErrore(My.Resources.UpdateFail, ex)
         End Try
     End Sub
 
@@ -205,7 +202,6 @@ Partial Public Class Procedura_guidata
             mRtu.nRetry = 3
             mRtu.Address = 1
             mRtu.Timeout = 1000
-            reg = New Integer(-1) {}
             pBarTest.Value = 10
             ' Registers 31..42 hold the IP address, mask and gateway, one octet per register.
             reg = mRtu.Read_Holding_Registers(31, 12)
@@ -346,7 +342,6 @@ Partial Public Class Procedura_guidata
     ''' ranges overlap, the last matching entry wins.
     ''' </summary>
     Private Function findTCPreadingStatusVal(ByVal c As clsTCPitem, ByRef tcpCfg As Integer(), ByRef tcpVal As Integer(), ByRef vs As Boolean, ByRef vf As String) As Boolean
-        Dim functionReturnValue As Boolean = Nothing
         Dim nTcpCfg As Integer = tcpCfg.Length \ 4 - 1
         For i As Integer = 0 To nTcpCfg
             Dim nStart As Integer = swap16(tcpCfg(0 + i * 4))
@@ -383,7 +378,7 @@ Partial Public Class Procedura_guidata
                 End If
             End If
         Next
-        Return functionReturnValue
+        Return False
     End Function
 
     ''' <summary>
