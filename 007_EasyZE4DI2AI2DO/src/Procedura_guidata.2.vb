@@ -424,12 +424,12 @@ Partial Public Class Procedura_guidata
 #Region "PAGINA ETHERNET E TCP"
     Private Sub cmbDHCP_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles cmbDHCP.SelectedIndexChanged
         If cmbDHCP.SelectedIndex <> 0 Then
-            setHDCP(False)
+            setDHCP(False)
         Else
-            setHDCP(True)
+            setDHCP(True)
         End If
     End Sub
-    Private Sub setHDCP(ByVal b As Boolean)
+    Private Sub setDHCP(ByVal b As Boolean)
         lblIP.Visible = b
         numIP1.Visible = b
         numIP2.Visible = b
@@ -467,10 +467,10 @@ Partial Public Class Procedura_guidata
     ''' </summary>
     Private Function extractNome(ByRef b As Integer(), ByVal offset As Integer) As String
         Dim s As String = ""
-        Dim loopTo As Integer = 0
+        Dim i As Integer = 0
         Do
-            Dim v1 As Integer = b(loopTo) \ 256
-            Dim v2 As Integer = b(loopTo) Mod 256
+            Dim v1 As Integer = b(i) \ 256
+            Dim v2 As Integer = b(i) Mod 256
             If v1 <> 0 Then
                 s &= Chr(v1)
             Else
@@ -481,8 +481,8 @@ Partial Public Class Procedura_guidata
             Else
                 Return s
             End If
-            loopTo += 1
-        Loop While loopTo <= 8
+            i += 1
+        Loop While i <= 8
         Return s
     End Function
 
