@@ -201,12 +201,12 @@ Partial Public Class Procedura_guidata
             Dim reg As Integer = cfgRegBase
             Dim pagine As Control()() = cfgPagine()
             For p As Integer = 0 To pagine.Length - 1
-                Dim reply As Integer() = cfgCodifica(pagine(p))
-                If mRtu.Write_Multiple_Register(reg, reply.Length, reply).Length = 0 Then
+                Dim valori As Integer() = cfgCodifica(pagine(p))
+                If mRtu.Write_Multiple_Register(reg, valori.Length, valori).Length = 0 Then
                     sendModbusError(Nothing, sh)
                     Return False
                 End If
-                reg += reply.Length
+                reg += valori.Length
                 pBar.Value = (p + 1) * 100 \ pagine.Length
             Next
             mCom.Serial_Close()
