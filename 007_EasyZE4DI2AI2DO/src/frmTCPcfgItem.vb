@@ -62,7 +62,7 @@ Public Class frmTCPcfgItem
         Me.Hide()
     End Sub
 
-    Private Sub frmINOUT_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmTCPcfgItem_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
     End Sub
 

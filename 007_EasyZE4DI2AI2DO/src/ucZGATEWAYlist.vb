@@ -166,7 +166,7 @@ Public Class ucZGATEWAYlist
         h = 21
         next_item = 0
     End Sub
-    Private Sub ucZLINKlist_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles MyBase.MouseClick
+    Private Sub ucZGATEWAYlist_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles MyBase.MouseClick
         Dim i As Integer
 
         For i = 0 To next_item - 1

@@ -55,7 +55,7 @@ Public Class ucZGATEWAYstatusItem
     Private Sub pbConnect_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
 
     End Sub
-    Private Sub ucZLINKitem_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles MyBase.MouseClick
+    Private Sub ucZGATEWAYstatusItem_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles MyBase.MouseClick
 
     End Sub
     Protected Overrides Sub OnNotifyMessage(ByVal m As System.Windows.Forms.Message)
@@ -71,7 +71,7 @@ Public Class ucZGATEWAYstatusItem
     Private Sub txtTCPtag_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles txtTCPtag.MouseClick
 
     End Sub
-    Private Sub txt485did_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles txtTCPVal.MouseClick
+    Private Sub txtTCPVal_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles txtTCPVal.MouseClick
 
     End Sub
     Private Sub txt485rid_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
@@ -80,13 +80,13 @@ Public Class ucZGATEWAYstatusItem
     Private Sub txt485reg_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
 
     End Sub
-    Private Sub txt485nreg_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles txtTCPdt.MouseClick
+    Private Sub txtTCPdt_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles txtTCPdt.MouseClick
 
     End Sub
     Private Sub txt485num_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
 
     End Sub
-    Private Sub txt485addr_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles txtTCPstat.MouseClick
+    Private Sub txtTCPstat_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles txtTCPstat.MouseClick
 
     End Sub
 End Class

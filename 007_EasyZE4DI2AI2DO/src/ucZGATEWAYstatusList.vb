@@ -43,7 +43,7 @@ Public Class ucZGATEWAYstatusList
         h = 21
 
     End Sub
-    Private Sub ucZLINKlist_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles MyBase.MouseClick
+    Private Sub ucZGATEWAYstatusList_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles MyBase.MouseClick
     End Sub
     Protected Overrides Sub OnNotifyMessage(ByVal m As System.Windows.Forms.Message)
         Const WM_ERASEBKGND As Integer = &H14
