@@ -1,4 +1,4 @@
-''' <summary>Start, wizard navigation, closing and the menus (issue 5, jobs 1 and 6).</summary>
+''' <summary>Start, wizard navigation, closing and the menus.</summary>
 <Collection("device")>
 Public Class AvvioTests
 

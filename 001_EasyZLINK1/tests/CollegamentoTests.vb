@@ -1,4 +1,4 @@
-''' <summary>Search, manual port, offline, test page and firmware page (issue 5, jobs 2 to 5).</summary>
+''' <summary>Search, manual port, offline, test page and firmware page.</summary>
 <Collection("device")>
 Public Class CollegamentoTests
 

@@ -1,4 +1,4 @@
-''' <summary>Configuration pages, link editing, file and device (issue 6).</summary>
+''' <summary>Configuration pages, link editing, file and device.</summary>
 <Collection("device")>
 Public Class ConfigurazioneTests
 

@@ -1,4 +1,4 @@
-''' <summary>Language, help and update check menus (issue 5, job 6).</summary>
+''' <summary>Language, help and update check menus.</summary>
 <Collection("device")>
 Public Class MenuTests
 
