@@ -184,7 +184,7 @@ Partial Public Class Procedura_guidata
         Next
     End Sub
 
-    Private Sub btnUpdateFirmware_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRicercaAut.Click
+    Private Sub btnRicercaAut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRicercaAut.Click
         ' Starts the automatic port scan. Back and Next stay disabled while Timer7 runs it.
         stato = Statos.ConnettoreBluetooth
 

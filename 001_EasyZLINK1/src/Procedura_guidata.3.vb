@@ -855,12 +855,12 @@ Partial Public Class Procedura_guidata
         TrackBarTimeoutRadio.Value = 16
     End Sub
 
-    Private Sub TrackBarTimeoutBus_Scroll_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TrackBarTimeoutBus.ValueChanged
+    Private Sub TrackBarTimeoutBus_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TrackBarTimeoutBus.ValueChanged
         ' Each bar step is 31.25 ms.
         TextBoxmsTimeoutBus.Text = TrackBarTimeoutBus.Value * 31.25
 
     End Sub
-    Private Sub btnRicercaMan_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRicercaMan.Click
+    Private Sub btnRicercaMan_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRicercaMan.Click
 
         'carichiamo la pagina della ricerca 
         stato = 11
@@ -918,7 +918,7 @@ Partial Public Class Procedura_guidata
 
   
    
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnUpgrade.Click
+    Private Sub btnUpgrade_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnUpgrade.Click
         stato = 14
         btnIndietro.Enabled = True
         btnAvanti.Enabled = False

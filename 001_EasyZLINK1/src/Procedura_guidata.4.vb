@@ -301,7 +301,7 @@ Partial Public Class Procedura_guidata
             setOffline(False)
             If cmbModbusCom.SelectedIndex <> -1 AndAlso checkConnected(cmbModbusCom.SelectedItem) Then
                 updateBLon = False
-                Button1_Click(Nothing, Nothing)
+                btnUpgrade_Click(Nothing, Nothing)
                 visualizzaMsg(My.Resources.ConnessoaZ)
                 showStatoConnesso()
             Else
