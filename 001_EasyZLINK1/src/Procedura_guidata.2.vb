@@ -14,9 +14,9 @@ Partial Public Class Procedura_guidata
 
         Dim i As Integer
 
-        Dim davis As clsDigitale
+        Dim dig As clsDigitale
         Dim analo As clsAnalogica
-        Dim xx As String
+        Dim sez As String
 
         ' Kept False for the whole load and set back at the end. An exception part way through
         ' leaves it False.
@@ -58,49 +58,49 @@ Partial Public Class Procedura_guidata
         numDigitali = clsINI.INI_LEGGI(f, sezMain, keyRemIOndigitali, "")
         For i = 1 To numDigitali
             digitali(i - 1) = New clsDigitale
-            davis = digitali(i - 1)
-            xx = String.Format("{0}{1}", sezDigitale, i)
-            davis.tipo = clsINI.INI_LEGGI(f, xx, keyRemIOdigitaleTipo, "")
-            davis.srgDispositivo = clsINI.INI_LEGGI(f, xx, keyRemIOdigitaleSrgDispositivo, "")
-            davis.srgNome = clsINI.INI_LEGGI(f, xx, keyRemIOdigitaleSrgNome, "")
-            davis.srgMBtype = clsINI.INI_LEGGI(f, xx, keyRemIOdigitaleSrgMBtype, "")
-            davis.srgMBaddr = clsINI.INI_LEGGI(f, xx, keyRemIOdigitaleSrgMBaddr, "")
-            davis.srgMBreg = clsINI.INI_LEGGI(f, xx, keyRemIOdigitaleSrgMBreg, "")
-            davis.srgMBbit = clsINI.INI_LEGGI(f, xx, keyRemIOdigitaleSrgMBbit, "")
-            davis.dstDispositivo = clsINI.INI_LEGGI(f, xx, keyRemIOdigitaleDstDispositivo, "")
-            davis.dstNome = clsINI.INI_LEGGI(f, xx, keyRemIOdigitaleDstNome, "")
-            davis.dstMBtype = clsINI.INI_LEGGI(f, xx, keyRemIOdigitaleDstMBtype, "")
-            davis.dstMBaddr = clsINI.INI_LEGGI(f, xx, keyRemIOdigitaleDstMBaddr, "")
-            davis.dstMBreg = clsINI.INI_LEGGI(f, xx, keyRemIOdigitaleDstMBreg, "")
-            davis.dstMBbit = clsINI.INI_LEGGI(f, xx, keyRemIOdigitaleDstMBbit, "")
-            davis.invert = clsINI.INI_LEGGI(f, xx, keyRemIOdigitaleInvert, "")
-            davis.fault = clsINI.INI_LEGGI(f, xx, keyRemIOdigitaleFault, "")
+            dig = digitali(i - 1)
+            sez = String.Format("{0}{1}", sezDigitale, i)
+            dig.tipo = clsINI.INI_LEGGI(f, sez, keyRemIOdigitaleTipo, "")
+            dig.srgDispositivo = clsINI.INI_LEGGI(f, sez, keyRemIOdigitaleSrgDispositivo, "")
+            dig.srgNome = clsINI.INI_LEGGI(f, sez, keyRemIOdigitaleSrgNome, "")
+            dig.srgMBtype = clsINI.INI_LEGGI(f, sez, keyRemIOdigitaleSrgMBtype, "")
+            dig.srgMBaddr = clsINI.INI_LEGGI(f, sez, keyRemIOdigitaleSrgMBaddr, "")
+            dig.srgMBreg = clsINI.INI_LEGGI(f, sez, keyRemIOdigitaleSrgMBreg, "")
+            dig.srgMBbit = clsINI.INI_LEGGI(f, sez, keyRemIOdigitaleSrgMBbit, "")
+            dig.dstDispositivo = clsINI.INI_LEGGI(f, sez, keyRemIOdigitaleDstDispositivo, "")
+            dig.dstNome = clsINI.INI_LEGGI(f, sez, keyRemIOdigitaleDstNome, "")
+            dig.dstMBtype = clsINI.INI_LEGGI(f, sez, keyRemIOdigitaleDstMBtype, "")
+            dig.dstMBaddr = clsINI.INI_LEGGI(f, sez, keyRemIOdigitaleDstMBaddr, "")
+            dig.dstMBreg = clsINI.INI_LEGGI(f, sez, keyRemIOdigitaleDstMBreg, "")
+            dig.dstMBbit = clsINI.INI_LEGGI(f, sez, keyRemIOdigitaleDstMBbit, "")
+            dig.invert = clsINI.INI_LEGGI(f, sez, keyRemIOdigitaleInvert, "")
+            dig.fault = clsINI.INI_LEGGI(f, sez, keyRemIOdigitaleFault, "")
         Next
 
         numAnalogiche = clsINI.INI_LEGGI(f, sezMain, keyRemIOnanalogiche, "")
         For i = 1 To numAnalogiche
             analogiche(i - 1) = New clsAnalogica
             analo = analogiche(i - 1)
-            xx = String.Format("{0}{1}", sezAnalogica, i)
-            analo.tipo = clsINI.INI_LEGGI(f, xx, keyRemIOanalogicaTipo, "")
-            analo.srgDispositivo = clsINI.INI_LEGGI(f, xx, keyRemIOanalogicaSrgDispositivo, "")
-            analo.srgNome = clsINI.INI_LEGGI(f, xx, keyRemIOanalogicaSrgNome, "")
-            analo.srgMBtype = clsINI.INI_LEGGI(f, xx, keyRemIOanalogicaSrgMBtype, "")
-            analo.srgMBaddr = clsINI.INI_LEGGI(f, xx, keyRemIOanalogicaSrgMBaddr, "")
-            analo.srgMBreg = clsINI.INI_LEGGI(f, xx, keyRemIOanalogicaSrgMBreg, "")
-            analo.dstDispositivo = clsINI.INI_LEGGI(f, xx, keyRemIOanalogicaDstDispositivo, "")
-            analo.dstNome = clsINI.INI_LEGGI(f, xx, keyRemIOanalogicaDstNome, "")
-            analo.dstMBtype = clsINI.INI_LEGGI(f, xx, keyRemIOanalogicaDstMBtype, "")
-            analo.dstMBaddr = clsINI.INI_LEGGI(f, xx, keyRemIOanalogicaDstMBaddr, "")
-            analo.dstMBreg = clsINI.INI_LEGGI(f, xx, keyRemIOanalogicaDstMBreg, "")
+            sez = String.Format("{0}{1}", sezAnalogica, i)
+            analo.tipo = clsINI.INI_LEGGI(f, sez, keyRemIOanalogicaTipo, "")
+            analo.srgDispositivo = clsINI.INI_LEGGI(f, sez, keyRemIOanalogicaSrgDispositivo, "")
+            analo.srgNome = clsINI.INI_LEGGI(f, sez, keyRemIOanalogicaSrgNome, "")
+            analo.srgMBtype = clsINI.INI_LEGGI(f, sez, keyRemIOanalogicaSrgMBtype, "")
+            analo.srgMBaddr = clsINI.INI_LEGGI(f, sez, keyRemIOanalogicaSrgMBaddr, "")
+            analo.srgMBreg = clsINI.INI_LEGGI(f, sez, keyRemIOanalogicaSrgMBreg, "")
+            analo.dstDispositivo = clsINI.INI_LEGGI(f, sez, keyRemIOanalogicaDstDispositivo, "")
+            analo.dstNome = clsINI.INI_LEGGI(f, sez, keyRemIOanalogicaDstNome, "")
+            analo.dstMBtype = clsINI.INI_LEGGI(f, sez, keyRemIOanalogicaDstMBtype, "")
+            analo.dstMBaddr = clsINI.INI_LEGGI(f, sez, keyRemIOanalogicaDstMBaddr, "")
+            analo.dstMBreg = clsINI.INI_LEGGI(f, sez, keyRemIOanalogicaDstMBreg, "")
             ' scala holds, in order, input begin, input end, output begin and output end, matching
             ' saveCFG.
-            analo.scala(0) = clsINI.INI_LEGGI(f, xx, keyRemIOanalogicaScalaInBegin, "")
-            analo.scala(1) = clsINI.INI_LEGGI(f, xx, keyRemIOanalogicaScalaInEnd, "")
-            analo.scala(2) = clsINI.INI_LEGGI(f, xx, keyRemIOanalogicaScalaOutBegin, "")
-            analo.scala(3) = clsINI.INI_LEGGI(f, xx, keyRemIOanalogicaScalaOutEnd, "")
-            analo.fault = clsINI.INI_LEGGI(f, xx, keyRemIOanalogicaFault, "")
-            analo.faultMode = clsINI.INI_LEGGI(f, xx, KeyRemIOanalogicaFaultMode, "")
+            analo.scala(0) = clsINI.INI_LEGGI(f, sez, keyRemIOanalogicaScalaInBegin, "")
+            analo.scala(1) = clsINI.INI_LEGGI(f, sez, keyRemIOanalogicaScalaInEnd, "")
+            analo.scala(2) = clsINI.INI_LEGGI(f, sez, keyRemIOanalogicaScalaOutBegin, "")
+            analo.scala(3) = clsINI.INI_LEGGI(f, sez, keyRemIOanalogicaScalaOutEnd, "")
+            analo.fault = clsINI.INI_LEGGI(f, sez, keyRemIOanalogicaFault, "")
+            analo.faultMode = clsINI.INI_LEGGI(f, sez, KeyRemIOanalogicaFaultMode, "")
         Next
 
         cmbFunzEnabled = True
@@ -113,9 +113,9 @@ Partial Public Class Procedura_guidata
     ''' </summary>
     Private Sub saveCFG(ByRef f As String)
         Dim i As Integer
-        Dim davis As clsDigitale
+        Dim dig As clsDigitale
         Dim analo As clsAnalogica
-        Dim xx As String
+        Dim sez As String
 
         clsINI.INI_SCRIVI(f, sezMain, keyBaudFisico, encodeCmb(ComboBoxBaudFisico))
         clsINI.INI_SCRIVI(f, sezMain, keyParityFisico, encodeCmb(ComboBoxParityFisico))
@@ -141,46 +141,46 @@ Partial Public Class Procedura_guidata
 
         clsINI.INI_SCRIVI(f, sezMain, keyRemIOndigitali, numDigitali)
         For i = 1 To numDigitali
-            davis = digitali(i - 1)
-            xx = String.Format("{0}{1}", sezDigitale, i)
-            clsINI.INI_SCRIVI(f, xx, keyRemIOdigitaleTipo, davis.tipo)
-            clsINI.INI_SCRIVI(f, xx, keyRemIOdigitaleSrgDispositivo, davis.srgDispositivo)
-            clsINI.INI_SCRIVI(f, xx, keyRemIOdigitaleSrgNome, davis.srgNome)
-            clsINI.INI_SCRIVI(f, xx, keyRemIOdigitaleSrgMBtype, davis.srgMBtype)
-            clsINI.INI_SCRIVI(f, xx, keyRemIOdigitaleSrgMBaddr, davis.srgMBaddr)
-            clsINI.INI_SCRIVI(f, xx, keyRemIOdigitaleSrgMBreg, davis.srgMBreg)
-            clsINI.INI_SCRIVI(f, xx, keyRemIOdigitaleSrgMBbit, davis.srgMBbit)
-            clsINI.INI_SCRIVI(f, xx, keyRemIOdigitaleDstDispositivo, davis.dstDispositivo)
-            clsINI.INI_SCRIVI(f, xx, keyRemIOdigitaleDstNome, davis.dstNome)
-            clsINI.INI_SCRIVI(f, xx, keyRemIOdigitaleDstMBtype, davis.dstMBtype)
-            clsINI.INI_SCRIVI(f, xx, keyRemIOdigitaleDstMBaddr, davis.dstMBaddr)
-            clsINI.INI_SCRIVI(f, xx, keyRemIOdigitaleDstMBreg, davis.dstMBreg)
-            clsINI.INI_SCRIVI(f, xx, keyRemIOdigitaleDstMBbit, davis.dstMBbit)
-            clsINI.INI_SCRIVI(f, xx, keyRemIOdigitaleInvert, davis.invert)
-            clsINI.INI_SCRIVI(f, xx, keyRemIOdigitaleFault, davis.fault)
+            dig = digitali(i - 1)
+            sez = String.Format("{0}{1}", sezDigitale, i)
+            clsINI.INI_SCRIVI(f, sez, keyRemIOdigitaleTipo, dig.tipo)
+            clsINI.INI_SCRIVI(f, sez, keyRemIOdigitaleSrgDispositivo, dig.srgDispositivo)
+            clsINI.INI_SCRIVI(f, sez, keyRemIOdigitaleSrgNome, dig.srgNome)
+            clsINI.INI_SCRIVI(f, sez, keyRemIOdigitaleSrgMBtype, dig.srgMBtype)
+            clsINI.INI_SCRIVI(f, sez, keyRemIOdigitaleSrgMBaddr, dig.srgMBaddr)
+            clsINI.INI_SCRIVI(f, sez, keyRemIOdigitaleSrgMBreg, dig.srgMBreg)
+            clsINI.INI_SCRIVI(f, sez, keyRemIOdigitaleSrgMBbit, dig.srgMBbit)
+            clsINI.INI_SCRIVI(f, sez, keyRemIOdigitaleDstDispositivo, dig.dstDispositivo)
+            clsINI.INI_SCRIVI(f, sez, keyRemIOdigitaleDstNome, dig.dstNome)
+            clsINI.INI_SCRIVI(f, sez, keyRemIOdigitaleDstMBtype, dig.dstMBtype)
+            clsINI.INI_SCRIVI(f, sez, keyRemIOdigitaleDstMBaddr, dig.dstMBaddr)
+            clsINI.INI_SCRIVI(f, sez, keyRemIOdigitaleDstMBreg, dig.dstMBreg)
+            clsINI.INI_SCRIVI(f, sez, keyRemIOdigitaleDstMBbit, dig.dstMBbit)
+            clsINI.INI_SCRIVI(f, sez, keyRemIOdigitaleInvert, dig.invert)
+            clsINI.INI_SCRIVI(f, sez, keyRemIOdigitaleFault, dig.fault)
         Next
 
         clsINI.INI_SCRIVI(f, sezMain, keyRemIOnanalogiche, numAnalogiche)
         For i = 1 To numAnalogiche
             analo = analogiche(i - 1)
-            xx = String.Format("{0}{1}", sezAnalogica, i)
-            clsINI.INI_SCRIVI(f, xx, keyRemIOanalogicaTipo, analo.tipo)
-            clsINI.INI_SCRIVI(f, xx, keyRemIOanalogicaSrgDispositivo, analo.srgDispositivo)
-            clsINI.INI_SCRIVI(f, xx, keyRemIOanalogicaSrgNome, analo.srgNome)
-            clsINI.INI_SCRIVI(f, xx, keyRemIOanalogicaSrgMBtype, analo.srgMBtype)
-            clsINI.INI_SCRIVI(f, xx, keyRemIOanalogicaSrgMBaddr, analo.srgMBaddr)
-            clsINI.INI_SCRIVI(f, xx, keyRemIOanalogicaSrgMBreg, analo.srgMBreg)
-            clsINI.INI_SCRIVI(f, xx, keyRemIOanalogicaDstDispositivo, analo.dstDispositivo)
-            clsINI.INI_SCRIVI(f, xx, keyRemIOanalogicaDstNome, analo.dstNome)
-            clsINI.INI_SCRIVI(f, xx, keyRemIOanalogicaDstMBtype, analo.dstMBtype)
-            clsINI.INI_SCRIVI(f, xx, keyRemIOanalogicaDstMBaddr, analo.dstMBaddr)
-            clsINI.INI_SCRIVI(f, xx, keyRemIOanalogicaDstMBreg, analo.dstMBreg)
-            clsINI.INI_SCRIVI(f, xx, keyRemIOanalogicaScalaInBegin, analo.scala(0))
-            clsINI.INI_SCRIVI(f, xx, keyRemIOanalogicaScalaInEnd, analo.scala(1))
-            clsINI.INI_SCRIVI(f, xx, keyRemIOanalogicaScalaOutBegin, analo.scala(2))
-            clsINI.INI_SCRIVI(f, xx, keyRemIOanalogicaScalaOutEnd, analo.scala(3))
-            clsINI.INI_SCRIVI(f, xx, keyRemIOanalogicaFault, analo.fault)
-            clsINI.INI_SCRIVI(f, xx, KeyRemIOanalogicaFaultMode, analo.faultMode)
+            sez = String.Format("{0}{1}", sezAnalogica, i)
+            clsINI.INI_SCRIVI(f, sez, keyRemIOanalogicaTipo, analo.tipo)
+            clsINI.INI_SCRIVI(f, sez, keyRemIOanalogicaSrgDispositivo, analo.srgDispositivo)
+            clsINI.INI_SCRIVI(f, sez, keyRemIOanalogicaSrgNome, analo.srgNome)
+            clsINI.INI_SCRIVI(f, sez, keyRemIOanalogicaSrgMBtype, analo.srgMBtype)
+            clsINI.INI_SCRIVI(f, sez, keyRemIOanalogicaSrgMBaddr, analo.srgMBaddr)
+            clsINI.INI_SCRIVI(f, sez, keyRemIOanalogicaSrgMBreg, analo.srgMBreg)
+            clsINI.INI_SCRIVI(f, sez, keyRemIOanalogicaDstDispositivo, analo.dstDispositivo)
+            clsINI.INI_SCRIVI(f, sez, keyRemIOanalogicaDstNome, analo.dstNome)
+            clsINI.INI_SCRIVI(f, sez, keyRemIOanalogicaDstMBtype, analo.dstMBtype)
+            clsINI.INI_SCRIVI(f, sez, keyRemIOanalogicaDstMBaddr, analo.dstMBaddr)
+            clsINI.INI_SCRIVI(f, sez, keyRemIOanalogicaDstMBreg, analo.dstMBreg)
+            clsINI.INI_SCRIVI(f, sez, keyRemIOanalogicaScalaInBegin, analo.scala(0))
+            clsINI.INI_SCRIVI(f, sez, keyRemIOanalogicaScalaInEnd, analo.scala(1))
+            clsINI.INI_SCRIVI(f, sez, keyRemIOanalogicaScalaOutBegin, analo.scala(2))
+            clsINI.INI_SCRIVI(f, sez, keyRemIOanalogicaScalaOutEnd, analo.scala(3))
+            clsINI.INI_SCRIVI(f, sez, keyRemIOanalogicaFault, analo.fault)
+            clsINI.INI_SCRIVI(f, sez, KeyRemIOanalogicaFaultMode, analo.faultMode)
         Next
     End Sub
 
