@@ -34,7 +34,7 @@ Partial Public Class Procedura_guidata
 
                 ' State 14 is the firmware update page. updateBLon tells it that the unit is in
                 ' bootloader mode.
-                stato = 14 'cosi carica correttamente la pagina dell'aggiornamento
+                stato = Statos.UpdateFirmware 'cosi carica correttamente la pagina dell'aggiornamento
                 btnIndietro.Enabled = True
                 btnAvanti.Enabled = True
                 btnSelectFWUpdate.Enabled = True
@@ -61,7 +61,7 @@ Partial Public Class Procedura_guidata
                     'in questo computer, EasyZLINK1 non c'è 
                     visualizzaMsg(My.Resources.NonTrovatoZ)
                     txtStato.Text = My.Resources.StNonConnesso
-                    stato = 1
+                    stato = Statos.ConnettoreDisconnesso
                     nuovaTab()
                     btnIndietro.Enabled = True
                     btnAvanti.Enabled = False
@@ -78,7 +78,7 @@ Partial Public Class Procedura_guidata
             cmbModbusCom.Items.AddRange(ricautComs)
             cmbModbusCom.SelectedIndex = ricautIndCom
             updateBLon = False
-            stato = 14
+            stato = Statos.UpdateFirmware
             btnIndietro.Enabled = True
             btnAvanti.Enabled = True
             btnSelectFWUpdate.Enabled = True
@@ -919,7 +919,7 @@ Partial Public Class Procedura_guidata
   
    
     Private Sub btnUpgrade_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnUpgrade.Click
-        stato = 14
+        stato = Statos.UpdateFirmware
         btnIndietro.Enabled = True
         btnAvanti.Enabled = False
         btnIndietro.Enabled = True

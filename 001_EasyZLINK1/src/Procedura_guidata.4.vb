@@ -293,7 +293,7 @@ Partial Public Class Procedura_guidata
 #Region "Tasti di navigazione"
     Private Sub btnAvanti_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAvanti.Click
         If stato = 0 Then
-            stato = 1
+            stato = Statos.ConnettoreDisconnesso
             btnIndietro.Enabled = True
             btnAvanti.Enabled = False
             txtStato.Text = My.Resources.StNonConnesso
@@ -308,7 +308,7 @@ Partial Public Class Procedura_guidata
                 visualizzaMsg(My.Resources.NonTrovatoZ)
                 txtStato.Text = My.Resources.StNonConnesso
             End If
-        ElseIf stato = 14 Then
+        ElseIf stato = Statos.UpdateFirmware Then
             stato = 15
             btnAvanti.Enabled = False
             btnIndietro.Enabled = True
@@ -327,16 +327,16 @@ Partial Public Class Procedura_guidata
     End Sub
 
     Private Sub btnIndietro_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnIndietro.Click
-        If stato = 1 Then
+        If stato = Statos.ConnettoreDisconnesso Then
             stato = 0
             btnIndietro.Enabled = False
             btnAvanti.Enabled = True
-        ElseIf stato = 11 Or stato = 14 Then
-            stato = 1
+        ElseIf stato = 11 Or stato = Statos.UpdateFirmware Then
+            stato = Statos.ConnettoreDisconnesso
             btnAvanti.Enabled = False
             txtStato.Text = My.Resources.StNonConnesso
         ElseIf stato = 15 Then
-            stato = 14
+            stato = Statos.UpdateFirmware
             btnAvanti.Enabled = True
         ElseIf stato = 16 Then
             Timer8.Stop()
@@ -344,7 +344,7 @@ Partial Public Class Procedura_guidata
             btnAvanti.Enabled = False
         ElseIf stato = 17 Then
             If offline Then
-                stato = 1
+                stato = Statos.ConnettoreDisconnesso
                 txtStato.Text = My.Resources.StNonConnesso
             Else
                 stato = 15
@@ -370,7 +370,7 @@ Partial Public Class Procedura_guidata
         Timer8.Stop()
         Timer7.Stop()
         Timer2.Stop()
-        stato = 1
+        stato = Statos.ConnettoreDisconnesso
         txtStato.Text = My.Resources.StNonConnesso
         btnAvanti.Enabled = False
         btnIndietro.Enabled = True
@@ -654,7 +654,7 @@ Partial Public Class Procedura_guidata
             btnIndietro.Enabled = True
             btnAvanti.Enabled = False
         Else
-            stato = 1
+            stato = Statos.ConnettoreDisconnesso
             txtStato.Text = My.Resources.StNonConnesso
             btnIndietro.Enabled = True
             btnAvanti.Enabled = False
@@ -669,7 +669,7 @@ Partial Public Class Procedura_guidata
     Private Sub btnSendStrum_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSendStrum.Click
         If offline Then
             If Not ricercaOffline() Then
-                stato = 1
+                stato = Statos.ConnettoreDisconnesso
                 txtStato.Text = My.Resources.StNonConnesso
                 nuovaTab()
                 btnIndietro.Enabled = True
