@@ -395,7 +395,6 @@ Partial Public Class Procedura_guidata
 
     'when backgroundworker starts now I check the hexfiles 
     Private Sub BackgroundWorker1_DoWork(ByVal sender As System.Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker1.DoWork
-        Dim worker As System.ComponentModel.BackgroundWorker = CType(sender, System.ComponentModel.BackgroundWorker)
         Dim result As HexImage.FileOpenResult = hexImage.OpenHexFile(openFileDialog1)
         barvalue = hexImage.getProgress
 

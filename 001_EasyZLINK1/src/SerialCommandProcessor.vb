@@ -287,8 +287,8 @@ Public Class SerialCommandProcessor
         ' Get a list of serial port names. 
         Dim items() As String = SerialPort.GetPortNames()
         For Each item As String In items
-            cbox.Items.Add(CObj(item))
-        Next                          ' An Object holds the item.
+            cbox.Items.Add(item)
+        Next
         ' With no serial ports the list stays empty and nothing is selected.
         If cbox.Items.Count > 0 Then cbox.SelectedIndex = 0
     End Sub
@@ -296,7 +296,7 @@ Public Class SerialCommandProcessor
     Public Sub ListBaudRateOptions(ByVal cbox As ComboBox)
         Dim allowedBaudRates() As String = {"1200", "2400", "9600", "14400", "28800", "57600", "115200", "230400"}
         For Each baudRate As String In allowedBaudRates
-            cbox.Items.Add(CObj(baudRate)) ' An Object holds the data.
+            cbox.Items.Add(baudRate)
         Next
         ' Index 6 is "115200". The box is disabled, so the user cannot change it.
         cbox.SelectedIndex = 6
@@ -306,7 +306,7 @@ Public Class SerialCommandProcessor
     Public Sub ListDataBitsOptions(ByVal cbox As ComboBox)
         Dim dataBitChoices() As String = {"7", "8", "9"}
         For Each item As String In dataBitChoices
-            cbox.Items.Add(CObj(item))                 'An Object holds the item.
+            cbox.Items.Add(item)
         Next
         ' Index 1 is "8".
         cbox.SelectedIndex = 1
@@ -316,7 +316,7 @@ Public Class SerialCommandProcessor
     Public Sub ListParityOptions(ByVal cbox As ComboBox)
         Dim paritychoices() As String = [Enum].GetNames(GetType(Parity))
         For Each item As String In paritychoices
-            cbox.Items.Add(CObj(item))                 'An Object holds the item.
+            cbox.Items.Add(item)
         Next
         cbox.SelectedIndex = 0
         cbox.Enabled = False
@@ -325,7 +325,7 @@ Public Class SerialCommandProcessor
     Public Sub ListStopBitsOptions(ByVal cbox As ComboBox)
         Dim stopbitChoices() As String = [Enum].GetNames(GetType(StopBits))
         For Each item As String In stopbitChoices
-            cbox.Items.Add(CObj(item))               'An Object holds the item.
+            cbox.Items.Add(item)
         Next
         ' Index 1 of the StopBits names is "One".
         cbox.SelectedIndex = 1
@@ -335,7 +335,7 @@ Public Class SerialCommandProcessor
     Public Sub ListFlowControlOptions(ByVal cbox As ComboBox)
         Dim flowControlChoices() As String = [Enum].GetNames(GetType(Handshake))
         For Each item As String In flowControlChoices
-            cbox.Items.Add(CObj(item))
+            cbox.Items.Add(item)
         Next
         cbox.SelectedIndex = 0
         cbox.Enabled = False
@@ -556,7 +556,7 @@ Public Class SerialCommandProcessor
     '--------------------------------------------------------------------------------------
     Private Function _computePageIndexFromAddr(ByVal addr As UInteger) As UInteger
         ' Pages are 512 bytes: 0xFBFE >> 9 = 125.
-        Return CUInt((addr >> 9))
+        Return addr >> 9
     End Function
 
     '--------------------------------------------------------------------------------------
@@ -568,7 +568,7 @@ Public Class SerialCommandProcessor
     '--------------------------------------------------------------------------------------
     Private Function _computePageStartAddrFromPageIndex(ByVal idx As UInteger) As UInteger
         ' Page 125 starts at 125 * 512 = 0xFA00.
-        Return CUInt((idx << 9))
+        Return idx << 9
     End Function
 
     '--------------------------------------------------------------------------------------
@@ -581,8 +581,7 @@ Public Class SerialCommandProcessor
     '--------------------------------------------------------------------------------------
     Private Function _computePageStartAddrFromAddr(ByVal addr As UInteger) As UInteger
         ' Clears the low 9 bits: 0x0412 gives 0x0400.
-        addr = addr And &HFFFFFE00UI
-        Return CUInt(addr)
+        Return addr And &HFFFFFE00UI
     End Function
 
     '--------------------------------------------------------------------------------------
@@ -605,7 +604,7 @@ Public Class SerialCommandProcessor
         ' 0x0F10 gives 0x110 + 1 = 273 bytes.
         If (endaddr >= (nextpageaddr)) Then
             'More than 1 page is being written
-            pagesize = CUInt(((nextpageaddr) - startaddr))
+            pagesize = nextpageaddr - startaddr
         Else
             'Only 1 page is being written
             'If this is the first HexImage page, the start address may not be
@@ -1213,11 +1212,11 @@ Public Class SerialCommandProcessor
 
                 ' Each block is at most BLOCK_SIZE bytes and the last one takes the rest, e.g. 17
                 ' of 273.
-                blockbytes = CUInt(mProgramPageBytes - mProgramPageByteIndex)
+                blockbytes = mProgramPageBytes - mProgramPageByteIndex
                 If (blockbytes > BLOCK_SIZE) Then
                     blockbytes = BLOCK_SIZE
                 End If
-                blockbyteaddr = CUInt(mProgramPageAddr + mProgramPageByteIndex)
+                blockbyteaddr = mProgramPageAddr + mProgramPageByteIndex
 
                 'Update variables for the state=_STS_WRITE_BLOCK
                 mProgramStatus = _STS_WRITE_BLOCK
@@ -1409,7 +1408,7 @@ Public Class SerialCommandProcessor
                 Dim codeAddr As UInteger = CUInt((mReceiveBuffer(2) + (mReceiveBuffer(3) * 256)))
                 Dim codeSize As UInteger = CUInt((mReceiveBuffer(4) + (mReceiveBuffer(5) * 256)))
                 Dim codeCrc As UInteger = CUInt((mReceiveBuffer(6) + (mReceiveBuffer(7) * 256)))
-                Dim signature As UInteger = CUInt(mReceiveBuffer(8))
+                Dim signature As UInteger = mReceiveBuffer(8)
                 ' FwPresente becomes the signature byte as two hex digits, e.g. 0x3D gives "3D";
                 ' outputString is the code size in decimal.
                 FwPresente = signature.ToString("X2")
