@@ -289,18 +289,18 @@ Partial Public Class Procedura_guidata
         insertItemNome(srgDisp, srgNome, v, 0)
         insertItemNome(dstDisp, dstNome, v, 9)
     End Sub
-    Private Sub insertItemNome(ByVal srgDisp As Integer, ByRef srgNome As String, ByRef v() As Integer, ByVal offset As Integer)
+    Private Sub insertItemNome(ByVal disp As Integer, ByRef nome As String, ByRef v() As Integer, ByVal offset As Integer)
 
         ' The device number has to fit in the high byte of the first word. Anything above 255 is
         ' stored as device 0.
-        If (srgDisp > 255) Then
-            srgDisp = 0
+        If (disp > 255) Then
+            disp = 0
         End If
 
         ' The high byte of word 0 holds the device and the low byte holds the first character.
         ' Each later word holds two more characters, high byte first. Example: device 3 with name
         ' "AB" gives v(offset)=3*256+65=833 and v(offset+1)=66*256=16896.
-        v(offset) = srgDisp * 256
+        v(offset) = disp * 256
 
         Dim nbit As Integer
         Dim i As Integer
@@ -310,16 +310,16 @@ Partial Public Class Procedura_guidata
         ' A name of exactly 16 characters has no zero after it, and getNome stops on its
         ' 16-character limit instead.
         For nbit = 1 To 16
-            If (nbit <= srgNome.Length) Then
+            If (nbit <= nome.Length) Then
                 If (i = 0) Then
-                    v(offset) += Asc(srgNome(nbit - 1))
+                    v(offset) += Asc(nome(nbit - 1))
                 Else
                     If ((i - 1) Mod 2 = 0) Then
                         ' This assignment clears the low byte too, so an even-length name already
                         ' ends in a zero byte.
-                        v(offset + 1 + (nbit - 1) \ 2) = Asc(srgNome(nbit - 1)) * 256
+                        v(offset + 1 + (nbit - 1) \ 2) = Asc(nome(nbit - 1)) * 256
                     Else
-                        v(offset + (nbit - 1) \ 2) += Asc(srgNome(nbit - 1))
+                        v(offset + (nbit - 1) \ 2) += Asc(nome(nbit - 1))
                     End If
                 End If
             Else
