@@ -1,4 +1,4 @@
-''' <summary>Jobs 4, 5 and 6: new configuration, its pages, sending it to one or several modules.</summary>
+''' <summary>New configuration, its pages, sending it to one or several modules.</summary>
 <Collection("Modulo")>
 Public Class ConfigurazioneTests
     <Fact>

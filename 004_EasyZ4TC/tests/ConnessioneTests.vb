@@ -1,4 +1,4 @@
-''' <summary>Jobs 2 and 3: automatic search, manual connection, offline; the identification rules.</summary>
+''' <summary>Automatic search, manual connection, offline; the identification rules.</summary>
 <Collection("Modulo")>
 Public Class ConnessioneTests
     <Fact>

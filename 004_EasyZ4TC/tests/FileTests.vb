@@ -1,4 +1,4 @@
-''' <summary>Job 7: save to file, load from file, load from the module, back to the menu.</summary>
+''' <summary>Save to file, load from file, load from the module, back to the menu.</summary>
 <Collection("Modulo")>
 Public Class FileTests
     Private Shared Function NuovoFile() As String

@@ -1,4 +1,4 @@
-''' <summary>Job 1 (start, welcome page, Forward / Back / Home) and the menus of job 9.</summary>
+''' <summary>Start, welcome page, Forward / Back / Home, and the menus.</summary>
 <Collection("Modulo")>
 Public Class NavigazioneTests
     <Fact>

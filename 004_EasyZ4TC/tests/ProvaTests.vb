@@ -1,4 +1,4 @@
-''' <summary>Job 8: the test page polls the live readings of the module (Timer4).</summary>
+''' <summary>The test page polls the live readings of the module (Timer4).</summary>
 <Collection("Modulo")>
 Public Class ProvaTests
     Private Shared Function Acceso(p As PictureBox) As Boolean

@@ -1,4 +1,4 @@
-''' <summary>Job 10: the calls a host program makes on the wizard.</summary>
+''' <summary>The calls a host program makes on the wizard.</summary>
 <Collection("Modulo")>
 Public Class PubblicheTests
     <Fact>
