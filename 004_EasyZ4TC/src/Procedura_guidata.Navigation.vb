@@ -310,7 +310,7 @@ Partial Public Class Procedura_guidata
             ' max 3 ripetizioni e timeout massimo 800 ms
             mRtu.nRetry = 3
             mRtu.Timeout = 800
-            mRtu.Address = CInt(addr)
+            mRtu.Address = addr
             Dim ris(-1) As Integer
             ris = mRtu.Read_Holding_Registers(16, 1)
             If ris.Length = 1 Then
