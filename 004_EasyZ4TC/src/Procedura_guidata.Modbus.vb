@@ -198,8 +198,7 @@ Partial Public Class Procedura_guidata
         bt(0) = reply(ind + 1) Mod 256
         bt(3) = reply(ind + 0) \ 256
         bt(2) = reply(ind + 0) Mod 256
-        Dim r As Single = BitConverter.ToSingle(bt, 0)
-        Return r
+        Return BitConverter.ToSingle(bt, 0)
     End Function
 
     Private Sub setFloat(ByRef reply As Integer(), ByVal ind As Integer, ByVal s As Single)
@@ -254,8 +253,7 @@ Partial Public Class Procedura_guidata
     ''' makes the sum negative, and CULng then throws.
     ''' </summary>
     Private Function getUnsignedLong(ByRef reply As Integer(), ByVal ind As Integer) As ULong
-        Dim v As ULong = CULng(reply(ind) * 65536L + reply(ind + 1))
-        Return v
+        Return CULng(reply(ind) * 65536L + reply(ind + 1))
     End Function
     ''' <summary>
     ''' Reads registers 1-2, 3-6 and 7-10 into the setup controls. Any empty reply or exception

@@ -441,8 +441,7 @@ Partial Public Class Procedura_guidata
         ' Each ra_values entry reads "baudIndex,parity,min-max"; baudIndex selects an item of
         ' cmbModbusBaud, whose text must hold the speed before the first space.
         Dim s As String = ra_values(ra_index)
-        Dim c1 As String = s.Substring(0, s.IndexOf(","))
-        Dim index_baud As Integer = Integer.Parse(c1)
+        Dim index_baud As Integer = Integer.Parse(s.Substring(0, s.IndexOf(",")))
         s = s.Substring(s.IndexOf(",") + 1)
         Dim baud As String = CStr(cmbModbusBaud.Items(index_baud))
         baud = baud.Substring(0, baud.IndexOf(" "))
@@ -569,8 +568,7 @@ Partial Public Class Procedura_guidata
     Private Sub decodeCmb(ByRef c As ComboBox, s As String)
         ' Only the text after the first comma is used as the index, so item texts must not contain
         ' a comma; "Type K,3" gives index 3. A value with no comma is parsed whole.
-        Dim s1 As String = s.Substring(s.IndexOf(",") + 1)
-        c.SelectedIndex = CInt(s1)
+        c.SelectedIndex = CInt(s.Substring(s.IndexOf(",") + 1))
     End Sub
 
     Private Sub btnLoadFile_Click(sender As Object, e As EventArgs) Handles btnLoadFile.Click
@@ -713,9 +711,7 @@ Partial Public Class Procedura_guidata
     ''' 0. For example, "v123" gives 1.2.3.0.
     ''' </summary>
     Private Function convertVersionDratefen(ByVal s As String) As Version
-        Dim v As Version
-        v = New Version(s.Substring(1, 1), s.Substring(2, 1), s.Substring(3, 1), 0)
-        Return v
+        Return New Version(s.Substring(1, 1), s.Substring(2, 1), s.Substring(3, 1), 0)
     End Function
 
     ''' <summary>
