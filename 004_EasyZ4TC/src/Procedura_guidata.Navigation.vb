@@ -216,7 +216,7 @@ Partial Public Class Procedura_guidata
             ra_index = 0
             ra_newAddr = False
             'calcola il numero massimo di combinazioni
-            Dim indice As Integer = 0
+            Dim combinazioni As Integer = 0
             For i As Integer = 0 To ra_values.Length - 1
                 Dim s As String = ra_values(i)
                 Dim min As String
@@ -228,9 +228,9 @@ Partial Public Class Procedura_guidata
                 ' Addresses per entry are counted inclusive, e.g. "1-10" gives 10. With entries of
                 ' 10 and 5 addresses and 2 ports, ra_total is 30, and the last tick shows 30 * 100
                 ' / 30 = 100 %.
-                indice = indice + CInt(max) - CInt(min) + 1
+                combinazioni = combinazioni + CInt(max) - CInt(min) + 1
             Next
-            ra_total = ricautComs.Length * indice
+            ra_total = ricautComs.Length * combinazioni
             ' ra_tent starts at 1 because the progress is drawn before the probe of each tick.
             ra_tent = 1
             Timer3.Start()
