@@ -445,7 +445,7 @@ Partial Public Class Procedura_guidata
         s = s.Substring(s.IndexOf(",") + 1)
         Dim baud As String = CStr(cmbModbusBaud.Items(index_baud))
         baud = baud.Substring(0, baud.IndexOf(" "))
-        Dim c2 As String = s.Substring(0, s.IndexOf(","))
+        Dim index_parity As String = s.Substring(0, s.IndexOf(","))
         s = s.Substring(s.IndexOf(",") + 1)
         Dim min As String = s.Substring(0, s.IndexOf("-"))
         Dim max As String = s.Substring(s.IndexOf("-") + 1)
@@ -454,8 +454,8 @@ Partial Public Class Procedura_guidata
             ra_addr_max = CInt(max)
             ra_newAddr = True 'assegnato il nuovo addr
         End If
-        If checkConnected(ricautComs(ricautIndCom), CInt(baud), CInt(c2), ra_addr) Then
-            If check_fw_rel(ricautComs(ricautIndCom), CInt(baud), CInt(c2), ra_addr) Then
+        If checkConnected(ricautComs(ricautIndCom), CInt(baud), CInt(index_parity), ra_addr) Then
+            If check_fw_rel(ricautComs(ricautIndCom), CInt(baud), CInt(index_parity), ra_addr) Then
                 Timer2.Stop()
                 cmbModbusCom.Items.Clear()
                 cmbModbusCom.Items.AddRange(ricautComs)
@@ -463,7 +463,7 @@ Partial Public Class Procedura_guidata
                 ' in the combo.
                 cmbModbusCom.SelectedIndex = ricautIndCom
                 cmbModbusBaud.SelectedIndex = index_baud
-                cmbModbusParity.SelectedIndex = CInt(c2)
+                cmbModbusParity.SelectedIndex = CInt(index_parity)
                 numModbusAddr.Value = ra_addr
                 stato = 7
                 btnIndietro.Enabled = True
