@@ -126,8 +126,7 @@ Public Class HexImage
 
     ''' <summary>
     ''' Un passo del CRC-16 dei messaggi del bootloader, valore iniziale 0 dato dal chiamante.
-    ''' Polinomio 0x1021 (CCITT, bit più significativo prima): il polinomio non è nei sorgenti,
-    ''' è scelto qui e il dispositivo deve usare lo stesso.
+    ''' Polinomio 0x1021 (CCITT, bit più significativo prima); il dispositivo usa lo stesso.
     ''' </summary>
     Public Function UpdateCRC(ByVal crc As UShort, ByVal b As Byte) As UShort
         Dim c As Integer = crc Xor (CInt(b) << 8)

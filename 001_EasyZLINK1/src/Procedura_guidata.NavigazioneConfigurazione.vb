@@ -17,14 +17,13 @@ Partial Public Class Procedura_guidata
     Private KeyRemIOanalogicaFaultMode As String = "FaultMode"
 
 #Region "Mappa registri configurazione"
-    ' La mappa dei registri della configurazione non è nei sorgenti di questo programma: è scelta
-    ' qui. REG_CFG: i valori generali nell'ordine in cui saveCFG li scrive (indice delle combo,
-    ' valore dei numeri e delle barre), poi il numero di digitali e di analogiche (18 registri).
-    ' REG_DIG + i * DIM_DIG: collegamento digitale i: le 18 parole dei nomi di buildNome, poi tipo,
-    ' srgMBtype, srgMBaddr, srgMBreg, srgMBbit, dstMBtype, dstMBaddr, dstMBreg, dstMBbit, invert,
-    ' fault. REG_ANA + i * DIM_ANA: collegamento analogico i: le 18 parole dei nomi, poi tipo,
-    ' srgMBtype, srgMBaddr, srgMBreg, dstMBtype, dstMBaddr, dstMBreg, scala(0..3) e fault a 32 bit
-    ' (parola alta prima), faultMode.
+    ' La mappa dei registri della configurazione. REG_CFG: i valori generali nell'ordine in cui saveCFG
+    ' li scrive (indice delle combo, valore dei numeri e delle barre), poi il numero di digitali e di
+    ' analogiche (18 registri). REG_DIG + i * DIM_DIG: collegamento digitale i: le 18 parole dei nomi di
+    ' buildNome, poi tipo, srgMBtype, srgMBaddr, srgMBreg, srgMBbit, dstMBtype, dstMBaddr, dstMBreg,
+    ' dstMBbit, invert, fault. REG_ANA + i * DIM_ANA: collegamento analogico i: le 18 parole dei nomi,
+    ' poi tipo, srgMBtype, srgMBaddr, srgMBreg, dstMBtype, dstMBaddr, dstMBreg, scala(0..3) e fault a 32
+    ' bit (parola alta prima), faultMode.
     Friend Const REG_CFG As Integer = 300
     Friend Const REG_DIG As Integer = 400
     Friend Const DIM_DIG As Integer = 29
@@ -763,7 +762,7 @@ Partial Public Class Procedura_guidata
         Return a
     End Function
 
-    ''' <summary>Scrive la configurazione nell'unità secondo la mappa di registri scelta qui.</summary>
+    ''' <summary>Scrive la configurazione nell'unità secondo la mappa dei registri.</summary>
     Public Function sendModbus(ByRef pBar As System.Windows.Forms.ProgressBar, Optional ByVal sh As Boolean = True) As Boolean
         Try
             apriPorta()

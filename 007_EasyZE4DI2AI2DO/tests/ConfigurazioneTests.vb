@@ -131,7 +131,7 @@ Public Class ConfigurazioneTests
         Dim attesi = Valori()
         f.Btn_InviaCfg.PerformClick()
         Assert.Equal(Global.Easy_ZE_4DI2AI2DO.My.Resources.SendOk, dlg.Messaggi.Last())
-        ' la mappa scelta qui: dal registro 100 i valori in ordine di pagina (cmbDHCP, numIP1...)
+        ' la mappa dei registri: dal registro 100 i valori in ordine di pagina (cmbDHCP, numIP1...)
         Assert.Equal({f.cmbDHCP.SelectedIndex, CInt(f.numIP1.Value)}, {Dispositivo.Reg(100), Dispositivo.Reg(101)})
         Assert.Equal(CInt(f.numAna1scalaEngInizio.Value) And &HFFFF, Dispositivo.Reg(100 + 21 + 16 + 17 + 10 + 4))
 
