@@ -677,7 +677,7 @@ Partial Public Class Procedura_guidata
     ''' Stops the status polling, automatic search and port refresh timers before returning to state
     ''' 1.
     ''' </summary>
-    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonHome.Click
+    Private Sub ButtonHome_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonHome.Click
         Timer4.Stop()
         Timer3.Stop()
         Timer2.Stop()
