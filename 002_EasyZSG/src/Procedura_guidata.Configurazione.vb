@@ -181,7 +181,7 @@ Partial Public Class Procedura_guidata
         reply(ind + 1) = CType(v Mod 65536, Integer)
     End Sub
 
-    Public Function sendModbus(ByRef pBar1 As System.Windows.Forms.ProgressBar, Optional ByVal sh As Boolean = True) As Boolean
+    Public Function sendModbus(ByRef pBar As System.Windows.Forms.ProgressBar, Optional ByVal sh As Boolean = True) As Boolean
         Try
             ' The port is closed first so that it reopens with the COM port, baud and parity now
             ' selected.
@@ -240,7 +240,7 @@ Partial Public Class Procedura_guidata
                 sendModbusError(Nothing, sh)
                 Return False
             End If
-            pBar1.Value = 10
+            pBar.Value = 10
             ' Register 58 packs several settings. The low bits hold resolution/1000*256 (250 gives
             ' 64). Bit 15 is set for hysteresis index 0, the output mode index is ORed in, and bit
             ' 7 is set for NoNcOut index 1.
@@ -269,7 +269,7 @@ Partial Public Class Procedura_guidata
                 sendModbusError(Nothing, sh)
                 Return False
             End If
-            pBar1.Value = 20
+            pBar.Value = 20
             data = New Integer(4) {}
             setFloat(data, 0, MaxOutWeight.Value)
             setFloat(data, 2, MinOutWeight.Value)
@@ -278,7 +278,7 @@ Partial Public Class Procedura_guidata
                 sendModbusError(Nothing, sh)
                 Return False
             End If
-            pBar1.Value = 30
+            pBar.Value = 30
             data = New Integer(4) {}
             setFloat(data, 0, Threshold.Value)
             setFloat(data, 2, DWeight.Value)
@@ -287,7 +287,7 @@ Partial Public Class Procedura_guidata
                 sendModbusError(Nothing, sh)
                 Return False
             End If
-            pBar1.Value = 50
+            pBar.Value = 50
             data = New Integer(0) {}
             ' Index 7 or above, and -1, fall through to &HED.
             If ComboBoxADCSpeed.SelectedIndex = 0 Then
@@ -312,7 +312,7 @@ Partial Public Class Procedura_guidata
                 sendModbusError(Nothing, sh)
                 Return False
             End If
-            pBar1.Value = 70
+            pBar.Value = 70
             data = New Integer(0) {}
             data(0) = DTime.Value
             reply = mRtu.Write_Single_Register(&H39, data(0))
@@ -320,7 +320,7 @@ Partial Public Class Procedura_guidata
                 sendModbusError(Nothing, sh)
                 Return False
             End If
-            pBar1.Value = 80
+            pBar.Value = 80
             data = New Integer(1) {}
             ' Register 3 holds the new address in the high byte and the parity index in the low
             ' byte, so address 5 with parity 2 gives 0x0502. Register 4 holds the baud index high
@@ -341,7 +341,7 @@ Partial Public Class Procedura_guidata
             mRtu.Timeout = 4000
             Dim tryy As Integer() = New Integer(1) {}
             tryy = mRtu.Read_Holding_Registers(0, 1)
-            pBar1.Value = 100
+            pBar.Value = 100
             mCom.Serial_Close()
             If sh Then
                 visualizzaMsg(My.Resources.SendOk)
