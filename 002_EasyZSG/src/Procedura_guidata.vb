@@ -843,9 +843,9 @@ Partial Public Class Procedura_guidata
         tmp = ra_values(ra_index)
 
         tmp1 = tmp.Substring(0, tmp.IndexOf(","))
-        ' Each ra_values entry is "baudIndex,parityIndex,min-max". baud keeps the combo index,
+        ' Each ra_values entry is "baudIndex,parityIndex,min-max". baudIndex keeps the combo index,
         ' while tmp1 becomes the numeric rate read from that combo item.
-        Dim baud As Integer = Integer.Parse(tmp1)
+        Dim baudIndex As Integer = Integer.Parse(tmp1)
 
         tmp = tmp.Substring(tmp.IndexOf(",") + 1)
         tmp1 = CType(cmbModbusBaud.Items(Integer.Parse(tmp1)), String)
@@ -882,7 +882,7 @@ Partial Public Class Procedura_guidata
                 cmbModbusCom.Items.Clear()
                 cmbModbusCom.Items.AddRange(ricautComs)
                 cmbModbusCom.SelectedIndex = ricautIndCom
-                cmbModbusBaud.SelectedIndex = baud
+                cmbModbusBaud.SelectedIndex = baudIndex
                 cmbModbusParity.SelectedIndex = CInt(par)
 
                 numModbusAddr.Value = ra_addr
