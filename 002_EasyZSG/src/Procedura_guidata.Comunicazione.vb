@@ -697,9 +697,7 @@ Partial Public Class Procedura_guidata
     ''' characters throws.
     ''' </summary>
     Private Function convertVersionDratefen(ByVal s As String) As Version
-        Dim v As Version
-        v = New Version(s.Substring(1, 1), s.Substring(2, 1), s.Substring(3, 1), 0)
-        Return v
+        Return New Version(s.Substring(1, 1), s.Substring(2, 1), s.Substring(3, 1), 0)
     End Function
     Private Sub AggiornamentoToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AggiornamentoToolStripMenuItem.Click
         checkVersione()

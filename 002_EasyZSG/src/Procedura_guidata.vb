@@ -120,22 +120,14 @@ Partial Public Class Procedura_guidata
     End Sub
 
     Private Function Right_Shift(ByVal valore As UInt32, ByVal nr_bit As Integer) As UInt32
-        Dim nuovo As UInt32
-
         ' The divisor 2 ^ nr_bit is a Double; shifting &H1234 by 4 gives &H123.
-        nuovo = CUInt(valore \ (2 ^ nr_bit))
-
-        Return nuovo
+        Return CUInt(valore \ (2 ^ nr_bit))
     End Function
 
     Private Function Left_Shift(ByVal valore As UInt32, ByVal nr_bit As Integer) As UInt32
-        Dim nuovo As UInt32
-
         ' Unlike <<, a product above UInt32.MaxValue makes CUInt throw OverflowException instead
         ' of dropping the high bits.
-        nuovo = CUInt(valore * (2 ^ nr_bit))
-
-        Return nuovo
+        Return CUInt(valore * (2 ^ nr_bit))
     End Function
 
 
