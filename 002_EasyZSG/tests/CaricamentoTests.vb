@@ -1,4 +1,4 @@
-''' <summary>Job 9: save and load a file, load from the instrument, the loaded-configuration page.</summary>
+''' <summary>Save and load a file, load from the instrument, the loaded-configuration page.</summary>
 <Collection("Dispositivo")>
 Public Class CaricamentoTests
 

@@ -1,4 +1,4 @@
-''' <summary>Jobs 5-8: configuration menu, the configuration steps and their rules, send, send and calibrate.</summary>
+''' <summary>Configuration menu, the configuration steps and their rules, send, send and calibrate.</summary>
 <Collection("Dispositivo")>
 Public Class ConfigurazioneTests
 

@@ -1,4 +1,4 @@
-''' <summary>Jobs 1-4: start, automatic search, manual connection, offline; identification rules.</summary>
+''' <summary>Start, automatic search, manual connection, offline; identification rules.</summary>
 <Collection("Dispositivo")>
 Public Class ConnessioneTests
 

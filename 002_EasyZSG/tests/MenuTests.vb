@@ -1,4 +1,4 @@
-''' <summary>Jobs 12-13: menus and buttons (help, working folder, language, update, exit, closing) and the public calls.</summary>
+''' <summary>Menus and buttons (help, working folder, language, update, exit, closing) and the public calls.</summary>
 <Collection("Dispositivo")>
 Public Class MenuTests
 

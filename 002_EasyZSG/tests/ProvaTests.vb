@@ -1,4 +1,4 @@
-''' <summary>Jobs 10-11: the test page (live values, tare in RAM) and the cell calibration.</summary>
+''' <summary>The test page (live values, tare in RAM) and the cell calibration.</summary>
 <Collection("Dispositivo")>
 Public Class ProvaTests
 
