@@ -73,7 +73,7 @@ Public Class FirmwareMenuTests
     <Fact>
     Public Sub Lingua_scelta_nel_menu_vale_al_prossimo_avvio()
         Dim ini = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments), "Dratefen", "Easy_ZE_4DI2AI2DO", "Easy_ZE_4DI2AI2DO.ini")
-        Dim prima = Controlli.clsINI.INI_LEGGI(ini, "GENERAL", "LANGUAGE", "it-IT")
+        Dim prima = Controlli.clsINI.INI_LEGGI(ini, "GENERAL", "LANGUAGE", "en")
         Dim testo = f.btnIndietro.Text
         Try
             For Each prova In {New With {.indice = 1, .cult = "en", .indietro = "< Back", .stato = "Not connected"},
